@@ -1,6 +1,6 @@
 Module Glow_mod
 
-    Public Jezyk, Zad As Integer
+    Public Jezyk, Zad, Produkt As Integer
     Public StalW(4) As Single
     Public L, b, Obc_ob, Obc_ch, g_g, Fire_lim As Single
     Public KodPrzes, Ugie, Dodaj_cwl, Fire_yes, Szuka, Wybr_bl, Wybr_tnr As Integer
@@ -9,7 +9,7 @@ Module Glow_mod
     ''' Hold the two title lines that Glowka writes to the plot file and that the title dialog
     ''' edits.
     ''' </summary>
-    Public Nagl4, Nagl6 As String
+    Public Nagl4, Nagl6, Ident As String
 
 
     ''' <summary>
@@ -110,11 +110,12 @@ errors:
 
     Sub Zapisz_Jezyk()
         ' Overwrites B2Main.cfg in the startup folder through file number 1, which must not
-        ' already be open. The file holds the language on the first line and the task on the
-        ' second, each with a label.
+        ' already be open. The file holds the language, the task and the product, one per line,
+        ' each with a label, the three records that Glowne_Load reads back.
         FileOpen(1, Application.StartupPath & "\B2Main.cfg", OpenMode.Output)
         Print(1, Format(Jezyk, "#0") & "   Jezyk" & vbCrLf)
         Print(1, Format(Zad, "#0") & "     Zadanie" & vbCrLf)
+        Print(1, Format(Produkt, "#0") & "   Produkt" & vbCrLf)
         FileClose(1)
     End Sub
 

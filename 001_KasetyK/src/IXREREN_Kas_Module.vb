@@ -19,10 +19,10 @@ Module IXREREN_Kas_Module
     ''' Msgtxt(n) is line n, counted from 0, of the language file loaded by Czytaj_Msg. Fields
     ''' declared without As are Object under Option Strict Off.
     ''' </summary>
-    Public Msgtxt() As Object, b_poza(20) As Boolean, Typ(50) As Object, bk(50) As Object, ZnalW(50) As Object, WykorzW(50) As Object, WykorzU(50) As Object, JminOK(50) As Object, JmaxOK(50) As Object, GOK(50) As Object, tOK(50) As Object, NazOK(50) As Object, ZnalW2(50) As Object, ZnalW3(50) As Object, NazOK2(50) As Object, NazOK3(50) As Object, bmax1(50) As Object, bmax2(50) As Object, bmax3(50) As Object, GOK_W(50) As Object, Liczba_przes, Ssa_ob, Ssa_ch, InfoL(50) As Object, DrukdodL1(50) As Object, IleMat(20) As Object, MatOK(50) As Object, MatOK2(50) As Object, MatOK3(50) As Object, Stal(4) As Object, StalWyb(4) As Object, Lista_blach(50) As Object, LSt(3) As Object, Ile_blach, ilekka, ilekka2, ilekka3, nrOK, nrOK2, nrOK3, Gwyb_w As Object, Kontynuacja As Boolean, Wyjscie_Czytaj_ekr As Boolean
+    Public Msgtxt(50) As Object, b_poza(50) As Boolean, Typ(50) As Object, bk(50) As Object, ZnalW(50) As Object, WykorzW(50) As Object, WykorzU(50) As Object, JminOK(50) As Object, JmaxOK(50) As Object, GOK(50) As Object, tOK(50) As Object, NazOK(50) As Object, ZnalW2(50) As Object, ZnalW3(50) As Object, NazOK2(50) As Object, NazOK3(50) As Object, bmax1(50) As Object, bmax2(50) As Object, bmax3(50) As Object, GOK_W(50) As Object, Liczba_przes, Ssa_ob, Ssa_ch, InfoL(50) As Object, DrukdodL1(50) As Object, IleMat(20) As Object, MatOK(50) As Object, MatOK2(50) As Object, MatOK3(50) As Object, Stal(4) As Object, StalWyb(4) As Object, Lista_blach(50) As Object, LSt(3) As Object, Ile_blach, ilekka, ilekka2, ilekka3, nrOK, nrOK2, nrOK3, Gwyb_w As Object, Kontynuacja As Boolean, Wyjscie_Czytaj_ekr As Boolean
     Public Const mm = " mm", kNm2 = " kN/m2", kGm2 = " kG/m2", cm4m = " cm4/m", kNm = " kN/m"
     Public MS(11) As Double, MD(10) As Double, RR(11) As Double, MD_CH(10) As Double, Lk(13) As Object, tk(6) As Object, T_VR(20) As Single, Akty As Single, Id2(4) As Object
-    Public Fire_yes, Fire_obl, TypWym, Nr_t, Ident, Wybr_t, DL14StyL, BP_SzerStyL, Nr_stali, typ_sta, i_ana
+    Public Fire_obl, TypWym, Nr_t, Wybr_t, DL14StyL, BP_SzerStyL, Nr_stali, typ_sta, i_ana
     Public robstr As String, pom As String, Krok As Integer, rowne_2 As Boolean, rowne_3 As Boolean
     Public Schema As Object, MetodaKT As Boolean, Larkusza As Object, B2WybStaL As Object, Dobrynr As Object
 

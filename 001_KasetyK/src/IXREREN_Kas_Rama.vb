@@ -82,7 +82,7 @@ Module IXREREN_Kas_Rama
     Private T_MRn(13) As Object
     Private TabugieP(3, 13, 39) As Object
     Private TabugieN(3, 13, 39) As Object
-    Private TabugieR(3, 13, 39) As Object
+    Public TabugieR(3, 13, 39) As Object
     Private TabugieS(3, 13, 39) As Object
     ''' <summary>
     ''' Ratios are stored from index 1, and slots above Liczba_war stay 0; with 30 slots and 7n − 5

@@ -265,8 +265,11 @@ Public Class IXREREN_Kas_Wyniki
         kan.Close()
     End Sub
 
+    ''' <summary>
+    ''' Closing hides the dialog and returns from ShowDialog; disposing it here, inside its own
+    ''' modal loop, left the main form disabled under Mono.
+    ''' </summary>
     Private Sub tbrWroc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrWroc.Click
-        Me.Dispose()
         Me.Close()
     End Sub
 
@@ -290,6 +293,7 @@ Public Class IXREREN_Kas_Wyniki
 
     Private Sub tbrExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrExit.Click
         Me.Close()
+        Kasety.Koniec_K = 0
         Kasety.Close()
         Me.Close()
     End Sub

@@ -103,6 +103,15 @@ Public Class Kasety
     ''' cmdSzukaj_t_2.
     ''' </summary>
     Dim Nazwa As Object
+    ''' <summary>
+    ''' What Koniec.txt tells the start screen when this form closes: 1 show it again, 0 end it too
+    ''' (set by the results' exit).
+    ''' </summary>
+    Friend Koniec_K As Integer = 1
+    ' Tabmom(ww, j, t) holds capacity for side ww (1 np, 2 ps), grid length j and thickness t;
+    ' Tabpr adds a first index for the deflection row chosen by Ugie.
+    Dim Tabmom(2, 13, 6) As Single
+    Dim Tabpr(2, 2, 13, 6) As Single
 
     Public Sub New()
         InitializeComponent()
@@ -504,10 +513,11 @@ ByVal Liczba2 As Single, ByVal LkataL As Integer, ByVal Nr_Lk As Integer) As Sin
         On Error GoTo Bledy_L_przed
 
         ' CSng raises error 13 on text that is not a number, which the handler below turns into
-        ' BladStyL = 1 and Kontynuacja = False.
-        LSt(1) = CSng(Text1_3.Text)
-        LSt(2) = CSng(Text1_1.Text)
-        LSt(3) = CSng(Text1_2.Text)
+        ' BladStyL = 1 and Kontynuacja = False. The spaces that Kasety_Load's "### ##0" puts
+        ' between the thousands are dropped first.
+        LSt(1) = CSng(Replace(Text1_3.Text, " ", ""))
+        LSt(2) = CSng(Replace(Text1_1.Text, " ", ""))
+        LSt(3) = CSng(Replace(Text1_2.Text, " ", ""))
 
         '------- Informacja o spodziewanej wielkości rozpiętuość ------------
 
@@ -861,6 +871,18 @@ Bledy_L_przed:
     ''' CancelButton, so Esc runs the same save-and-quit path, and End stops the whole process after
     ''' saving.
     ''' </summary>
+    ''' <summary>
+    ''' Every way out passes here: Koniec.txt tells the start screen, which waits for this program,
+    ''' whether to come back. The message loop is ended too, since Mono keeps it running when the
+    ''' form is closed from inside the results dialog.
+    ''' </summary>
+    Private Sub Kasety_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        FileOpen(1, System.Windows.Forms.Application.StartupPath & "\Koniec.txt", OpenMode.Output)
+        Print(1, Format(Koniec_K, "0"), vbCrLf)
+        FileClose(1)
+        Application.Exit()
+    End Sub
+
     Private Sub cmdKoniec_2_Click(sender As Object, e As EventArgs) Handles cmdKoniec_2.Click
         Nie_Koniec = False
         Czytaj_ekr()
@@ -869,15 +891,144 @@ Bledy_L_przed:
         End
     End Sub
 
+    ''' <summary>
+    ''' Reads the tables of the chosen profile and steel for pressure (side 1, np file) and suction
+    ''' (side 2, ps file): the Jmin and Jmax lines, then the block of the chosen layout into Tabmom
+    ''' and Tabpr. Each thickness block is three rows of Ile_L values, so one layout takes 3 ×
+    ''' Ile_t lines and the skip steps over the blocks of the layouts before it.
+    ''' </summary>
+    Private Sub Czytaj_tab()
+        Dim ww, p, t, j As Integer
+        B2WybStaL = Nr_stali - 1
+        ' Profile letter plus steel number: TypWym 1 and Nr_stali 2 give "B2KB1", so the files
+        ' read are B2KB1np.dan and B2KB1ps.dan.
+        Nazwa = "B2K" & Chr(65 + TypWym) & Format(B2WybStaL, "")
+        For ww = 1 To 2
+            FileOpen(1, System.Windows.Forms.Application.StartupPath & "\" & Nazwa & IIf(ww = 1, "np", "ps") & ".dan", OpenMode.Input)
+            For p = 1 To Ile_t
+                Input(1, Jmin(p))
+            Next
+            For p = 1 To Ile_t
+                Input(1, Jmax(p))
+            Next p
+            Przewin(3 * Ile_t * Schema)
+            For t = 1 To Ile_t
+                For j = 1 To Ile_L
+                    Input(1, Tabmom(ww, j, t))
+                Next
+                For j = 1 To Ile_L
+                    Input(1, Tabpr(1, ww, j, t))
+                Next
+                For j = 1 To Ile_L
+                    Input(1, Tabpr(2, ww, j, t))
+                Next
+            Next
+            FileClose(1)
+        Next ww
+    End Sub
+
+    ''' <summary>
+    ''' The four utilisations at span L, interpolated down from grid length Lk(Nr_lk), for
+    ''' thickness number t: capacity (WykorzW) and deflection (WykorzU) for pressure (1) and
+    ''' suction (2).
+    ''' </summary>
+    Private Sub Wykorz_t(ByVal t As Integer)
+        Dim Nosn, a As Object
+        '----- dla momentu przęsłowego
+        Nosn = InterpoL(Tabmom(1, Nr_lk, t), _
+                    Tabmom(1, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+
+        WykorzW(1) = Obc_ob / Nosn
+
+        Nosn = InterpoL(Tabmom(2, Nr_lk, t), _
+                    Tabmom(2, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+        WykorzW(2) = Ssa_ob / Nosn
+
+        '-------- ugięcie ma być < L/l50
+        '--------- dla strony obciażonej
+        a = InterpoL(Tabpr(Ugie, 1, Nr_lk, t), _
+                   Tabpr(Ugie, 1, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+        WykorzU(1) = Obc_ch / a
+        '--------- dla strony odwróconej
+        a = InterpoL(Tabpr(Ugie, 2, Nr_lk, t), _
+                   Tabpr(Ugie, 2, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+        WykorzU(2) = Ssa_ch / a
+    End Sub
+
+    ''' <summary>
+    ''' Szuka 1: the longest span up to 8500 at which the thickness chosen on screen passes all four
+    ''' checks. The grid is tried from the longest length down; between the passing grid length and
+    ''' the next one the span is narrowed in 10 mm steps with the same interpolation. Dobrynr is the
+    ''' grid index found, 0 when even the shortest length fails.
+    ''' </summary>
+    Private Sub cmdSzukaj_L_2_Click(sender As Object, e As EventArgs)
+        Dim k As Integer
+
+        Kontynuacja = True
+        Czytaj_ekr()
+        If Kontynuacja = False Then Exit Sub
+        Szuka = 1
+        Czytaj_tab()
+        Dobrynr = 0
+        For k = Ile_L To 1 Step -1
+            L = Lk(k)
+            Nr_lk = k
+            Wykorz_t(Wybr_tnr)
+            If WykorzW(1) <= 1 And WykorzW(2) <= 1 And WykorzU(1) <= 1 And WykorzU(2) <= 1 Then Dobrynr = k : Exit For
+        Next
+        If Dobrynr > 0 And Dobrynr < Ile_L Then
+            Nr_lk = Dobrynr + 1
+            For L = Lk(Nr_lk) - 10 To Lk(Dobrynr) Step -10
+                Wykorz_t(Wybr_tnr)
+                If WykorzW(1) <= 1 And WykorzW(2) <= 1 And WykorzU(1) <= 1 And WykorzU(2) <= 1 Then Exit For
+            Next
+        End If
+        LSt(1) = L
+        Wybr_t = tk(Wybr_tnr)
+        tOK(1) = Wybr_t
+        Ident = "600 x " & Id2(TypWym + 1)
+        NazOK(1) = Ident
+        IXREREN_Kas_Wyniki.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Szuka 3: the four utilisations of the thickness chosen on screen at the spans on screen. Spans
+    ''' within 3 % of each other are checked at the longest (MetodaK, and Szuka becomes 300 so that
+    ''' the results list every span); spans further apart are refused with dialog style 4.
+    ''' </summary>
+    Private Sub cmdWybrane_2_Click(sender As Object, e As EventArgs)
+        Dim k As Integer
+
+        Kontynuacja = True
+        Czytaj_ekr()
+        If Kontynuacja = False Then Exit Sub
+        L = LSt(1)
+        MetodaK()
+        If MetodaKT = False Then
+            DL14StyL = 4
+            IXREREN_DL14.ShowDialog()
+            Exit Sub
+        End If
+        Szuka = 3 * Szukapom
+        For k = 1 To Ile_L
+            If Lk(k) >= L Then Nr_lk = k : Exit For
+        Next
+        Czytaj_tab()
+        Wykorz_t(Wybr_tnr)
+        Dobrynr = 0
+        If WykorzW(1) <= 1 And WykorzW(2) <= 1 And WykorzU(1) <= 1 And WykorzU(2) <= 1 Then Dobrynr = Wybr_tnr
+        Wybr_t = tk(Wybr_tnr)
+        tOK(1) = Wybr_t
+        Ident = "600 x " & Id2(TypWym + 1)
+        NazOK(1) = Ident
+        IXREREN_Kas_Wyniki.ShowDialog()
+    End Sub
+
     Private Sub cmdSzukaj_t_2_Click(sender As Object, e As EventArgs) Handles cmdSzukaj_t_2.Click
         Dim Lryg(4) As Object
         Dim Lryd(4) As Object
         Dim tryg(4) As Object
         Dim trld(4) As Object
-        ' Tabmom(ww, j, t) holds capacity for side ww (1 np, 2 ps), grid length j and thickness t;
-        ' Tabpr adds a first index for the deflection row chosen by Ugie.
-        Dim Tabmom(2, 13, 6) As Single
-        Dim Tabpr(2, 2, 13, 6) As Single
         Dim k, Nosn, a, p, t, j As Object
         Dim ww As Integer
         Dim pp As Object
@@ -900,10 +1051,6 @@ Bledy_L_przed:
 
         ' The lookup uses only the first span.
         L = LSt(1)
-        B2WybStaL = Nr_stali - 1
-        ' Profile letter plus steel number: TypWym 1 and Nr_stali 2 give "B2KB1", so the files
-        ' read are B2KB1np.dan and B2KB1ps.dan.
-        Nazwa = "B2K" & Chr(65 + TypWym) & Format(B2WybStaL, "")
         ' Atlas dla blach
         For k = 1 To Ile_L
             If Lk(k) >= LSt(1) Then Nr_lk = k : Exit For
@@ -912,161 +1059,39 @@ Bledy_L_przed:
         '--------okładne szukanie bieżemy charakterystyczne wartości
         '------- jeżeli moment jest ujemny na l
         Pozytyw = False
+        Czytaj_tab()
         '-------odczyt lewy do obliczenia naporów
         For ww = 1 To 2
-            If Pozytyw = True Then
-                pp = "ps"
-            Else
-                pp = "np"
-            End If
-            FileOpen(1, System.Windows.Forms.Application.StartupPath & "\" & Nazwa & pp & ".dan", OpenMode.Input)
+            ' Thicknesses are tried thinnest first; capacity is checked before deflection,
+            ' and the first one with both utilisations at most 1 is kept. Example: Obc_ob
+            ' 1.2 against capacity 1.0 fails, against 1.5 gives 0.8 and goes on to the
+            ' deflection check.
+            For t = 1 To Ile_t
+                ' interpolacja dla moment g=a(l)
+                Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
+                            Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+                If Pozytyw = False Then
+                    WykorzW(ww) = Obc_ob / Nosn
+                Else
+                    WykorzW(ww) = Ssa_ob / Nosn
+                End If
+                If WykorzW(ww) <= 1.0 Then
+                    ' to samo dla ugięcia
+                    a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
+                               Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
 
-            For p = 1 To Ile_t
-                Input(1, Jmin(p))
+                    If Pozytyw = False Then
+                        WykorzU(ww) = Obc_ch / a
+                    Else
+                        WykorzU(ww) = Ssa_ch / a
+
+                    End If
+                    If WykorzU(ww) <= 1.0 Then
+                        NrrO(ww) = t
+                        Exit For
+                    End If
+                End If
             Next
-            For p = 1 To Ile_t
-                Input(1, Jmax(p))
-            Next p
-            Select Case Schema
-                Case 2
-                    ' Each thickness block is three rows of Ile_L values, so one layout takes 3 ×
-                    ' Ile_t = 18 lines; the skip steps over the one-span and two-span blocks that
-                    ' precede the three-span block.
-                    k = 3 * Ile_t + 3 * Ile_t
-                    Przewin(k)
-                    For t = 1 To Ile_t
-
-                        For j = 1 To Ile_L
-                            Input(1, Tabmom(ww, j, t))
-                        Next
-                        For j = 1 To Ile_L
-                            Input(1, Tabpr(1, ww, j, t))
-                        Next
-                        For j = 1 To Ile_L
-                            Input(1, Tabpr(2, ww, j, t))
-                        Next
-
-                    Next
-                    ' Thicknesses are tried thinnest first; capacity is checked before deflection,
-                    ' and the first one with both utilisations at most 1 is kept. Example: Obc_ob
-                    ' 1.2 against capacity 1.0 fails, against 1.5 gives 0.8 and goes on to the
-                    ' deflection check.
-                    For t = 1 To Ile_t
-                        ' interpolacja dla moment g=a(l)
-                        Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
-                                    Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-                        If Pozytyw = False Then
-                            WykorzW(ww) = Obc_ob / Nosn
-                        Else
-                            WykorzW(ww) = Ssa_ob / Nosn
-                        End If
-                        If WykorzW(ww) <= 1.0 Then
-                            ' to samo dla ugięcia
-                            a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
-                                       Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-
-                            If Pozytyw = False Then
-                                WykorzU(ww) = Obc_ch / a
-                            Else
-                                WykorzU(ww) = Ssa_ch / a
-
-                            End If
-                            If WykorzU(ww) <= 1.0 Then
-                                NrrO(ww) = t
-                                Exit For
-                            End If
-                        End If
-                    Next
-                ' Same search for two spans after skipping the one-span block.
-                Case 1
-                    k = 3 * Ile_t
-                    Przewin(k)
-                    For t = 1 To Ile_t
-                        For j = 1 To Ile_L
-                            Input(1, Tabmom(ww, j, t))
-                        Next
-                        For j = 1 To Ile_L
-                            Input(1, Tabpr(1, ww, j, t))
-                        Next
-
-                        For j = 1 To Ile_L
-                            Input(1, Tabpr(2, ww, j, t))
-                        Next
-                    Next
-
-                    For t = 1 To Ile_t
-                        '----- dla momentu przęsłowego
-                        Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
-                                    Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-
-                        If Pozytyw = False Then
-                            WykorzW(ww) = Obc_ob / Nosn
-                        Else
-                            WykorzW(ww) = Ssa_ob / Nosn
-                        End If
-                        If WykorzW(ww) <= 1.0 Then
-                            '--------- dla momentu podporowego
-                            a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
-                                       Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-
-                            If Pozytyw = False Then
-                                WykorzU(ww) = Obc_ch / a
-                            Else
-                                WykorzU(ww) = Ssa_ch / a
-
-                            End If
-                            If WykorzU(ww) <= 1.0 Then
-                                NrrO(ww) = t
-                                Exit For
-                            End If
-
-                        End If
-                    Next
-
-                ' The one-span block follows the header directly, so nothing is skipped.
-                Case 0
-                    For t = 1 To Ile_t
-                        For j = 1 To Ile_L
-                            Input(1, Tabmom(ww, j, t))
-                        Next j
-                        For j = 1 To Ile_L
-                            Input(1, Tabpr(1, ww, j, t))
-                        Next
-                        For j = 1 To Ile_L
-                            Input(1, Tabpr(2, ww, j, t))
-                        Next
-
-                    Next
-
-                    For t = 1 To Ile_t
-                        '----- dla momentu przęsłowego
-                        Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
-                                    Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-                        If Pozytyw = False Then
-                            WykorzW(ww) = Obc_ob / Nosn
-                        Else
-                            WykorzW(ww) = Ssa_ob / Nosn
-                        End If
-
-                        If WykorzW(ww) <= 1.0 Then
-                            '--------- dla momentu podporowego
-                            a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
-                                       Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-                            If Pozytyw = False Then
-                                WykorzU(ww) = Obc_ch / a
-                            Else
-                                WykorzU(ww) = Ssa_ch / a
-
-                            End If
-
-                            If WykorzU(ww) <= 1.0 Then
-                                NrrO(ww) = t : Exit For
-                            End If
-                        End If
-                    Next
-            End Select
-
-            FileClose(1)
             Pozytyw = True
         Next ww
         '------ dla momentu przęsłowego
@@ -1080,28 +1105,9 @@ Bledy_L_przed:
 
         ' Recomputes all four utilisations at the governing thickness, because each side's search
         ' stopped at its own thickness; Dobrynr records the one-based index.
-        If Nr_t > 0 Then
-            '----- dla momentu przęsłowego
-            Nosn = InterpoL(Tabmom(1, Nr_lk, Nr_t + 1), _
-                        Tabmom(1, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
-
-            WykorzW(1) = Obc_ob / Nosn
-
-            Nosn = InterpoL(Tabmom(2, Nr_lk, Nr_t + 1), _
-                        Tabmom(2, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
-            WykorzW(2) = Ssa_ob / Nosn
-
-            '-------- ugięcie ma być < L/l50
-            '--------- dla strony obciażonej
-            a = InterpoL(Tabpr(Ugie, 1, Nr_lk, Nr_t + 1), _
-                       Tabpr(Ugie, 1, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
-            WykorzU(1) = Obc_ch / a
-            '--------- dla strony odwróconej
-            a = InterpoL(Tabpr(Ugie, 2, Nr_lk, Nr_t + 1), _
-                       Tabpr(Ugie, 2, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
-            WykorzU(2) = Ssa_ch / a
+        If Nr_t >= 0 Then
+            Wykorz_t(Nr_t + 1)
             Dobrynr = Nr_t + 1
-
         End If
 
         ' If any check still fails, the thickest sheet (index 6, 1.25) is taken and its
@@ -1111,24 +1117,7 @@ Bledy_L_przed:
             Nr_t = 5  ' przepisanie nr grubości
             Wybr_t = tk(Nr_t + 1)
 
-            Nosn = InterpoL(Tabmom(1, Nr_lk, 6), _
-                        Tabmom(1, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
-
-            WykorzW(1) = Obc_ob / Nosn
-
-            Nosn = InterpoL(Tabmom(2, Nr_lk, 6), _
-                        Tabmom(2, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
-            WykorzW(2) = Ssa_ob / Nosn
-
-            '-------- ugięcie ma być < L/l50
-            '--------- dla strony obciażonej
-            a = InterpoL(Tabpr(Ugie, 1, Nr_lk, 6), _
-                       Tabpr(Ugie, 1, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
-            WykorzU(1) = Obc_ch / a
-            '--------- dla strony odwróconej
-            a = InterpoL(Tabpr(Ugie, 2, Nr_lk, 6), _
-                       Tabpr(Ugie, 2, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
-            WykorzU(2) = Ssa_ch / a
+            Wykorz_t(6)
             Dobrynr = 0
         End If
         tOK(1) = Wybr_t

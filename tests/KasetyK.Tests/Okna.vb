@@ -1,0 +1,42 @@
+''' <summary>
+''' Test helper: answers the modal dialogs that a handler opens. A Windows Forms timer ticks inside
+''' the modal loop of ShowDialog, so the answer runs while the handler under test waits.
+''' </summary>
+Module Okna
+    Private ReadOnly Zegary As New List(Of Timer)
+
+    ''' <summary>
+    ''' Once a form of type T is shown, runs akcja on it a single time. The returned list holds the
+    ''' form it answered, so an empty list means the dialog never opened.
+    ''' </summary>
+    Function Gdy(Of T As Form)(akcja As Action(Of T)) As List(Of T)
+        Dim znalezione As New List(Of T)
+        Dim zegar As New Timer With {.Interval = 100}
+        AddHandler zegar.Tick,
+            Sub()
+                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(o) o.Visible)
+                If f IsNot Nothing Then
+                    zegar.Stop()
+                    znalezione.Add(f)
+                    akcja(f)
+                End If
+            End Sub
+        Zegary.Add(zegar)
+        zegar.Start()
+        Return znalezione
+    End Function
+
+    ''' <summary>Stops the answers that were never used, so they do not reach the next test.</summary>
+    Sub Sprzatnij()
+        For Each z In Zegary
+            z.Stop()
+            z.Dispose()
+        Next
+        Zegary.Clear()
+    End Sub
+
+    ''' <summary>The text of a UTF-16 drawing script that the program wrote beside itself.</summary>
+    Function Wydruk(nazwa As String) As String
+        Return File.ReadAllText(Path.Combine(Application.StartupPath, nazwa))
+    End Function
+End Module
