@@ -527,7 +527,7 @@ Public Class BP_Wybblachy
                     WykorzU(1) = (Obc_ch + ((Dodaj_cwl * WspolCwla(KodPrzes) * gk(Wybr_tnr)))) / WartUpom
 
             End Select
-
+            FileClose(1)
 
             ' tOK(1) records the chosen thickness value, not its list index.
             tOK(1) = tk(Wybr_tnr)
@@ -536,7 +536,7 @@ Public Class BP_Wybblachy
             ' True tells the caller a sheet was chosen and its tables loaded; btnWroc_Click sets
             ' False instead.
             Kontynuacja = True
-            Me.Dispose()
+            Me.Close()
 
         End If
 

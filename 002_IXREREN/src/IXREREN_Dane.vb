@@ -144,10 +144,10 @@ Public Class IXREREN_Dane
         End Select
 
         ' The language file is chosen by Jezyk 0 to 6. LineInput fails if the file has fewer than
-        ' 40 lines.
+        ' 48 lines; IXREREN_DL14 reads lines 47 and 48.
         FileOpen(1, Application.StartupPath & "\B2_Bla" & Jezyk2, OpenMode.Input)
 
-        For i = 1 To 40
+        For i = 1 To 48
             Msgtxt(i) = LineInput(1)
         Next i
 
@@ -1003,7 +1003,7 @@ Public Class IXREREN_Dane
             Print(1, StalW(2) & "  S280" & vbCrLf)
             Print(1, StalW(3) & "  S320" & vbCrLf)
             Print(1, StalW(4) & "  S350" & vbCrLf)
-            Print(1, Wybr_bl & "  Wybr_bl" & vbCrLf)
+            Print(1, Wybr_blacha & "  Wybr_bl" & vbCrLf)
             Print(1, Wybr_tnr & "  Wybrtnr" & vbCrLf)
 
             FileClose(1)
@@ -1034,7 +1034,7 @@ Public Class IXREREN_Dane
             Print(1, StalW(2) & "  S280" & vbCrLf)
             Print(1, StalW(3) & "  S320" & vbCrLf)
             Print(1, StalW(4) & "  S350" & vbCrLf)
-            Print(1, Wybr_bl & "  Wybr_bl" & vbCrLf)
+            Print(1, Wybr_blacha & "  Wybr_bl" & vbCrLf)
             Print(1, Wybr_tnr & "  Wybrtnr" & vbCrLf)
 
             FileClose(1)
@@ -1379,6 +1379,7 @@ Public Class IXREREN_Dane
     '_____________________________________________________
     Private Sub btnSzukajwyb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSzukajwyb.Click
 
+        Kontynuacja = True
         Czytaj_Ekran()
         Zapisz_cfg()
         Sprawdz_dlug()

@@ -566,7 +566,7 @@ Public Class IXREREN_Styki
         Else
 
             ' Nos_lacz and NazwaWkr are not set in this method for the user's fastener.
-            IXREREN_Lacz.ShowDialog()
+            BELVATEC_Lacz.ShowDialog()
 
         End If
 
@@ -614,7 +614,7 @@ Public Class IXREREN_Styki
         End Select
 
 
-        IXREREN_StyWyn.ShowDialog()
+        BELVATEC_StyWyn.ShowDialog()
         ' A result dialog that clears Kontynuacja also closes this form.
         If Kontynuacja = False Then
             Me.Close()

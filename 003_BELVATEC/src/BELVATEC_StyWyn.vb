@@ -39,7 +39,7 @@ Public Class BELVATEC_StyWyn
         VScrollBar1.Maximum = PictureBox1.Height - 0.76 * Me.Height
         VScrollBar1.Left = PictureBox1.Width
 
-        ' Only values 0 to 5 are mapped; any other value leaves the path empty, so ReadAllLines
+        ' Only values 0 to 6 are mapped; any other value leaves the path empty, so ReadAllLines
         ' below throws.
         Select Case Jezyk
             Case 0
@@ -53,6 +53,8 @@ Public Class BELVATEC_StyWyn
             Case 4
                 Plik_SOO = Application.StartupPath & "\B2_StHU.txt"
             Case 5
+                Plik_SOO = Application.StartupPath & "\B2_StCZ.txt"
+            Case 6
                 Plik_SOO = Application.StartupPath & "\B2_StSK.txt"
         End Select
 
@@ -96,9 +98,9 @@ Public Class BELVATEC_StyWyn
             ka1.WriteLine("14,0.,17.,1") : ka1.WriteLine("14,0.,0.,1")
             ka1.WriteLine("14,143.,17.,0") : ka1.WriteLine("14,143.,0.,1")
             ka1.WriteLine("5,1.0,2.0,53.0,12.0")
-            ' LastIndexOf is zero based, so Mid returns the folder without its last backslash,
-            ' e.g. "C:\a\b.x" gives "C:\a". P1S must contain a backslash.
-            P4S = Mid(P1S, 1, P1S.LastIndexOf("\"))
+            ' LastIndexOfAny is zero based, so Mid returns the folder without its last separator
+            ' ('\' or '/'), e.g. "C:\a\b.x" gives "C:\a".
+            P4S = Mid(P1S, 1, P1S.LastIndexOfAny({"\"c, "/"c}))
             ka1.WriteLine(P4S & "\BP2logo.bmp")
             ka1.WriteLine("3,55.,6.0,1,2.5,4.5,1.,0.0,0,0,0,700,5") : ka1.WriteLine(Nagl4)
             ka1.WriteLine("3,55.,12.,1,1.8,4.0,1.,0.0,0,0,0,700,5") : ka1.WriteLine(Nagl6)

@@ -1,5 +1,7 @@
+Imports System.Reflection
+
 ''' <summary>
-''' Test helper: answers the modal dialogs that a handler opens. A Windows Forms timer ticks inside
+''' Test helper, shared by the test projects: answers the modal dialogs that a handler opens. A Windows Forms timer ticks inside
 ''' the modal loop of ShowDialog, so the answer runs while the handler under test waits.
 ''' </summary>
 Module Okna
@@ -35,8 +37,18 @@ Module Okna
         Zegary.Clear()
     End Sub
 
+    ''' <summary>A click on a control that has no PerformClick (pictures, labels).</summary>
+    Sub Klik(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A file beside the program.</summary>
+    Function Plik(nazwa As String) As String
+        Return Path.Combine(Application.StartupPath, nazwa)
+    End Function
+
     ''' <summary>The text of a UTF-16 drawing script that the program wrote beside itself.</summary>
     Function Wydruk(nazwa As String) As String
-        Return File.ReadAllText(Path.Combine(Application.StartupPath, nazwa))
+        Return File.ReadAllText(Plik(nazwa))
     End Function
 End Module

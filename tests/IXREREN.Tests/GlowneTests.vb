@@ -1,0 +1,101 @@
+Imports IXREREN
+Imports Xunit
+
+''' <summary>
+''' The start screen: languages, task choice, product, task 0 and the way out.
+''' </summary>
+<Collection("IXREREN")>
+Public Class GlowneTests
+    Implements IDisposable
+
+    Private ReadOnly Okno As Glowne
+
+    Public Sub New()
+        File.WriteAllLines(Plik("B2Main.cfg"), {"0   Jezyk", "0     Zadanie", "0   Produkt"})
+        Okno = New Glowne()
+        Okno.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sprzatnij()
+        Okno.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Jezyki_napisyIWyborWracaPrzyNastepnymStarcie()
+        Dim flagi = {Okno.PictureBox1, Okno.PictureBox2, Okno.PictureBox3, Okno.PictureBox4, Okno.PictureBox5, Okno.PictureBox6, Okno.PictureBox7}
+        Dim dalej = {"Dalej  >>", "Next  >>", "Mai departe >>", "Дальше  >>", "Tovább  >>", "Dále  >>", "Ďalej  >>"}
+        For j = 0 To 6
+            Klik(flagi(j))
+            Assert.Equal(dalej(j), Okno.btnDalej.Text)
+            Using nastepne As New Glowne()
+                nastepne.Show()
+                Assert.Equal(dalej(j), nastepne.btnDalej.Text)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub WyborZadania_iProduktu()
+        Klik(Okno.Label3)
+        Assert.Equal(2, Zad)
+        Assert.Equal("NOŚNOŚĆ  BLACH  TRAPEZOWYCH II", Okno.Label1.Text)
+        Klik(Okno.Label4)
+        Assert.Equal("NOŚNOŚĆ  KASET  ŚCIENNYCH", Okno.Label1.Text)
+        Klik(Okno.Label2)
+        Assert.Equal(0, Zad)
+        Assert.Equal("NOŚNOŚĆ  BLACH  TRAPEZOWYCH I", Okno.Label1.Text)
+
+        Klik(Okno.PictureBoxL)
+        Assert.Equal(1, Produkt)
+        Klik(Okno.PictureBox1)
+        Using nastepne As New Glowne()
+            nastepne.Show()
+            Assert.Equal(1, Produkt)
+        End Using
+        Klik(Okno.PictureBoxL)
+        Assert.Equal(0, Produkt)
+    End Sub
+
+    <Fact>
+    Public Sub Zadanie0_otwieraDaneIPowrot()
+        Klik(Okno.Label2)
+        Dim dane = Gdy(Of IXREREN_Dane)(Sub(f)
+                                            Assert.False(Okno.Visible)
+                                            f.btnWroc.PerformClick()
+                                        End Sub)
+        Okno.btnDalej.PerformClick()
+        Assert.Single(dane)
+        Assert.Equal("IXREREN: Dane - układy podstawowe", dane(0).Text)
+        Assert.True(Okno.Visible)
+        dane(0).Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Wyjscie_zapisujeJezykIKonczyProgram()
+        File.WriteAllLines(Plik("B2Main.cfg"), {"4   Jezyk", "0     Zadanie", "0   Produkt"})
+        Zad = 0
+        Dim program As New ProcessStartInfo("mono", """" & Plik("IXREREN.exe") & """") With {.UseShellExecute = False, .WorkingDirectory = Application.StartupPath}
+        program.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p = Process.Start(program)
+            Dim okno As String = ""
+            For proba = 1 To 60
+                okno = Xdotool("search --name Kil").Trim()
+                If okno <> "" Then Exit For
+                Threading.Thread.Sleep(500)
+            Next
+            Assert.NotEqual("", okno)
+            Xdotool("mousemove --window " & okno.Split(ControlChars.Lf)(0) & " 10 10 click 1")
+            Assert.True(p.WaitForExit(20000))
+        End Using
+        Assert.Equal({"4   Jezyk", "0     Zadanie", "0   Produkt"}, File.ReadAllLines(Plik("B2Main.cfg")))
+    End Sub
+
+    Private Function Xdotool(polecenie As String) As String
+        Using x = Process.Start(New ProcessStartInfo("xdotool", polecenie) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim wynik = x.StandardOutput.ReadToEnd()
+            x.WaitForExit()
+            Return wynik
+        End Using
+    End Function
+End Class
