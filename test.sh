@@ -5,7 +5,7 @@ set -uo pipefail
 cd "$(dirname "$0")"
 dotnet build Programy.sln -nologo -v q || exit 1
 passed=0; failed=0; status=0
-for dll in tests/*/bin/*.Tests.dll; do
+for dll in tests/*/bin/*.Tests.dll tests/*/bin/*/*.Tests.dll; do
   out=$(cd "$(dirname "$dll")" && MONO_IOMAP=all xvfb-run -a mono xunit.console.exe "$(basename "$dll")" -noappdomain -parallel none 2>&1)
   rc=$?
   echo "$out"

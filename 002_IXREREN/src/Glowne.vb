@@ -285,8 +285,10 @@ Public Class Glowne
                 Me.Hide()
 
                 ' Quotes keep a StartupPath with spaces intact. Wait = True blocks here until
-                ' KasetyK exits, so Koniec.txt is read only after it has been written.
-                Dim Wynik As Integer = Shell(Chr(34) & Application.StartupPath & "\Kasety\KasetyK.exe" & Chr(34), AppWinStyle.NormalFocus, True)
+                ' KasetyK exits, so Koniec.txt is read only after it has been written. Path.Combine
+                ' gives the separator of the system: under Mono a path with '\' starts the program
+                ' but leaves its folder unknown, so its own assemblies are not found.
+                Dim Wynik As Integer = Shell(Chr(34) & IO.Path.Combine(Application.StartupPath, "Kasety", "KasetyK.exe") & Chr(34), AppWinStyle.NormalFocus, True)
 
                 FileOpen(1, Application.StartupPath & "\Kasety\Koniec.txt", OpenMode.Input)
                 Input(1, a)
@@ -305,13 +307,13 @@ Public Class Glowne
                 FileClose(1)
                 Me.Hide()
                 ' jest to program w wersji DOS 
-                Dim Zmi As Integer = Shell("Modul2\BELVATEC4a.exe", AppWinStyle.NormalFocus, True)
+                Dim Zmi As Integer = Shell(Chr(34) & IO.Path.Combine(Application.StartupPath, "Modul2", "BELVATEC4a.exe") & Chr(34), AppWinStyle.NormalFocus, True)
 
                 FileOpen(1, Application.StartupPath & "\Modul2\IXREREN_KontMod2.cfg", OpenMode.Input)
                 Input(1, a)
                 FileClose(1)
-                ' Only 1 brings the start screen back.
-                If a = 1 Then Me.Show()
+                ' Only 1 brings the start screen back; anything else closes it, as in task 1.
+                If a = 1 Then Me.Show() Else Me.Close()
 
         End Select
     End Sub

@@ -407,7 +407,7 @@ Public Class BELVATEC_Styki
 
             Kon_lacz = Pocz_lacz + Ile_t_laczz(Wybr_Lacz) - 1
 
-            Sciezka = Mid(Application.StartupPath, 1, System.Windows.Forms.Application.StartupPath.LastIndexOf("\")) & "\Baza"
+            Sciezka = Mid(Application.StartupPath, 1, System.Windows.Forms.Application.StartupPath.LastIndexOfAny({"\"c, "/"c})) & "\Baza"
 
             FileOpen(Nr, Sciezka & "\Laczni2.txt", OpenMode.Input)
             ' Skips Numer_zaakcept - 1 lines, so the next read starts that fastener's row.
@@ -603,7 +603,7 @@ Public Class BELVATEC_Styki
         cmbLaczniki.Items.Clear()
 
         Ilacz = 0
-        Sciezka = Mid(Application.StartupPath, 1, System.Windows.Forms.Application.StartupPath.LastIndexOf("\")) & "\Baza"
+        Sciezka = Mid(Application.StartupPath, 1, System.Windows.Forms.Application.StartupPath.LastIndexOfAny({"\"c, "/"c})) & "\Baza"
 
         FileOpen(Nr, Sciezka & "\Laczni1.txt", OpenMode.Input)
         ' Each record holds: line number in Laczni2.txt, name line, lowest and highest thickness,

@@ -94,8 +94,8 @@ Public Class BP72_Wykres
         Wykres.DrawLine(Pisak4, 930, 160, 930, 160.0F + MG_MPP(NLlok, L4, 1) * SkalQ)                   ' 930=960-30 !!!
         Wykres.Dispose()                                                                                ' Nie będzie dalej rysowanie
         Me.Invalidate()
-        WykresVirt.Save(Application.StartupPath & "\" & "Wykres.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
-        WykresVirt.Save(Application.StartupPath & "\" & "Wykres.png", System.Drawing.Imaging.ImageFormat.Png)
+        WykresVirt.Save(IO.Path.Combine(Application.StartupPath, "Wykres.bmp"), System.Drawing.Imaging.ImageFormat.Bmp)
+        WykresVirt.Save(IO.Path.Combine(Application.StartupPath, "Wykres.png"), System.Drawing.Imaging.ImageFormat.Png)
         Me.Close()
     End Sub
 

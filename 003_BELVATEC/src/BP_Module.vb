@@ -446,9 +446,9 @@ L0:
         Dim j As Integer
 
         Tekst12 = "B2_Bla"
-        ' Parent folder of P1S plus "\Frazy\". For example, "C:\A\B" gives "C:\A\Frazy\". P1S must
-        ' contain a backslash, or Mid gets a negative length.
-        P4S = Mid(P1S, 1, P1S.LastIndexOf("\")) & "\Frazy\"
+        ' Parent folder of P1S plus "\Frazy\". For example, "C:\A\B" gives "C:\A\Frazy\". The last
+        ' separator may be '\' or '/'.
+        P4S = Mid(P1S, 1, P1S.LastIndexOfAny({"\"c, "/"c})) & "\Frazy\"
         Select Case Jezyk
             Case 0
                 Nazwa = Application.StartupPath & "\" & "\BPpl.txt"

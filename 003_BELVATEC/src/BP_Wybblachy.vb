@@ -159,11 +159,11 @@ Public Class BP_Wybblachy
         If Produkt = 0 Then
             nazwa2 = "B2B" & Format(9 + Nr_wybr_blachy, "00")
             NrParam = 9 + Nr_wybr_blachy
-            P3S = Mid(P1S, 1, P1S.LastIndexOf("\")) & "\Baza\"
+            P3S = Mid(P1S, 1, P1S.LastIndexOfAny({"\"c, "/"c})) & "\Baza\"
         Else
             nazwa2 = "B2I" & Format(9 + Nr_wybr_blachy, "00")
             NrParam = 9 + Nr_wybr_blachy
-            P3S = Mid(P1S, 1, P1S.LastIndexOf("\")) & "\BazaI\"
+            P3S = Mid(P1S, 1, P1S.LastIndexOfAny({"\"c, "/"c})) & "\BazaI\"
         End If
 
         ' File layout: a title line, the thickness count, four more lines that are skipped, then

@@ -83,10 +83,9 @@ Partial Public Class BP_WynikiBwz2
             ' "14:05:33" becomes "14:05".
             kan.WriteLine(Format(dnia, "dd/MM/yyyy") + "  " + Mid(TimeString, 1, Len(TimeString) - 3))
             kan.WriteLine("5,1.,1.5,53.0,12.5")
-            ' This takes P1S up to its last backslash, so the logo is read from the parent folder,
-            ' e.g. "C:\A\B" gives "C:\A". If P1S has no backslash, the length is -1 and Mid
-            ' throws.
-            Temat = Mid(P1S, 1, P1S.LastIndexOf("\"))
+            ' This takes P1S up to its last separator ('\' or '/'), so the logo is read from the
+            ' parent folder, e.g. "C:\A\B" gives "C:\A".
+            Temat = Mid(P1S, 1, P1S.LastIndexOfAny({"\"c, "/"c}))
 
             ' Produkt = 0 selects the first logo; any other value selects the "_i" one.
             If Produkt = 0 Then

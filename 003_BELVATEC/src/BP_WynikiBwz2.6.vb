@@ -99,7 +99,7 @@ Partial Public Class BP_WynikiBwz2
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Dim i As Integer
-        BP_Tytul.ShowDialog()
+        IXREREN_Pla_Tytul.ShowDialog()
         ZapisBwz_dla_W98()
         FileOpen(1, P1S & "\W_KK.txt", OpenMode.Output)
         Print(1, "-20, 0.85, 0.4, 0.9" & vbCrLf)
@@ -126,6 +126,9 @@ Partial Public Class BP_WynikiBwz2
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         BELVATEC_Styki.ShowDialog()
+        ' A closed dialog is only hidden; disposing it makes the next opening start from its Load
+        ' defaults, whose radio buttons set TypSt.
+        BELVATEC_Styki.Dispose()
     End Sub
 
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

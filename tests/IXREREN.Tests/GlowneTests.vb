@@ -91,6 +91,46 @@ Public Class GlowneTests
         Assert.Equal({"4   Jezyk", "0     Zadanie", "0   Produkt"}, File.ReadAllLines(Plik("B2Main.cfg")))
     End Sub
 
+    ''' <summary>
+    ''' Sends Esc to a module's window once it shows, from a thread of its own, while Glowne waits
+    ''' for the module to end.
+    ''' </summary>
+    Private Function ZamknijGdyOtwarte(tytul As String) As Threading.Tasks.Task
+        Return Threading.Tasks.Task.Run(Sub()
+                                            Dim okno = Xdotool("search --sync --onlyvisible --name " & tytul).Trim().Split(ControlChars.Lf)(0)
+                                            Threading.Thread.Sleep(1000)
+                                            Xdotool("windowfocus " & okno & " key Escape")
+                                        End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Zadanie1_uruchamiaKasetyKWWybranymJezykuIWraca()
+        Dim folder = Path.Combine(Application.StartupPath, "Kasety")
+        File.Delete(Path.Combine(folder, "Koniec.txt"))
+        Klik(Okno.PictureBox2)
+        Klik(Okno.Label4)
+        Dim wyjscie = ZamknijGdyOtwarte("^Kasety$")
+        Okno.btnDalej.PerformClick()
+        Assert.True(wyjscie.Wait(30000))
+        Assert.StartsWith("1 ", File.ReadAllLines(Path.Combine(folder, "B2Main.cfg"))(0))
+        Assert.Equal("1", File.ReadAllText(Path.Combine(folder, "Koniec.txt")).Trim())
+        Assert.True(Okno.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Zadanie2_uruchamiaBELVATEC4aWWybranymJezykuIWraca()
+        Dim folder = Path.Combine(Application.StartupPath, "Modul2")
+        File.Delete(Path.Combine(folder, "IXREREN_KontMod2.cfg"))
+        Klik(Okno.PictureBox2)
+        Klik(Okno.Label3)
+        Dim wyjscie = ZamknijGdyOtwarte("Beam.scheme")
+        Okno.btnDalej.PerformClick()
+        Assert.True(wyjscie.Wait(30000))
+        Assert.Equal({"1   Jezyk", "2     Zadanie", "0   Produkt"}, File.ReadAllLines(Path.Combine(folder, "B2Main.cfg")))
+        Assert.Equal(1, CInt(File.ReadAllText(Path.Combine(folder, "IXREREN_KontMod2.cfg"))))
+        Assert.True(Okno.Visible)
+    End Sub
+
     Private Function Xdotool(polecenie As String) As String
         Using x = Process.Start(New ProcessStartInfo("xdotool", polecenie) With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim wynik = x.StandardOutput.ReadToEnd()
