@@ -42,6 +42,15 @@ Module Okna
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs a program (xdotool) to its end and returns what it printed.</summary>
+    Function Uruchom(program As String, argumenty As String) As String
+        Using p = Process.Start(New ProcessStartInfo(program, argumenty) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim wynik = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return wynik
+        End Using
+    End Function
+
     ''' <summary>A file beside the program.</summary>
     Function Plik(nazwa As String) As String
         Return Path.Combine(Application.StartupPath, nazwa)

@@ -985,10 +985,7 @@ Bledy_L_przed:
         End If
         LSt(1) = L
         Wybr_t = tk(Wybr_tnr)
-        tOK(1) = Wybr_t
-        Ident = "600 x " & Id2(TypWym + 1)
-        NazOK(1) = Ident
-        IXREREN_Kas_Wyniki.ShowDialog()
+        Pokaz_wyniki()
     End Sub
 
     ''' <summary>
@@ -1018,7 +1015,15 @@ Bledy_L_przed:
         Dobrynr = 0
         If WykorzW(1) <= 1 And WykorzW(2) <= 1 And WykorzU(1) <= 1 And WykorzU(2) <= 1 Then Dobrynr = Wybr_tnr
         Wybr_t = tk(Wybr_tnr)
+        Pokaz_wyniki()
+    End Sub
+
+    ''' <summary>
+    ''' Hands the chosen thickness Wybr_t and the tray's name to the results dialog and opens it.
+    ''' </summary>
+    Private Sub Pokaz_wyniki()
         tOK(1) = Wybr_t
+        ' The label uses the same TypWym + 1 index as Id2 in Kasety_Load.
         Ident = "600 x " & Id2(TypWym + 1)
         NazOK(1) = Ident
         IXREREN_Kas_Wyniki.ShowDialog()
@@ -1120,11 +1125,7 @@ Bledy_L_przed:
             Wykorz_t(6)
             Dobrynr = 0
         End If
-        tOK(1) = Wybr_t
-        ' The label uses the same TypWym + 1 index as Id2 in Kasety_Load.
-        Ident = "600 x " & Id2(TypWym + 1)
-        NazOK(1) = Ident
-        IXREREN_Kas_Wyniki.ShowDialog()
+        Pokaz_wyniki()
         Exit Sub
 
     End Sub

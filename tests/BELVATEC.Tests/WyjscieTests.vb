@@ -8,13 +8,6 @@ Imports Xunit
 <Collection("BELVATEC")>
 Public Class WyjscieTests
 
-    Private Shared Function Uruchom(program As String, argumenty As String) As String
-        Dim p = Process.Start(New ProcessStartInfo(program, argumenty) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim wynik = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return wynik
-    End Function
-
     <Fact>
     Public Sub Koniec_mowiEkranowiStartowemuBySiePokazal()
         Dim folder = Application.StartupPath

@@ -80,12 +80,12 @@ Public Class GlowneTests
         Using p = Process.Start(program)
             Dim okno As String = ""
             For proba = 1 To 60
-                okno = Xdotool("search --name Kil").Trim()
+                okno = Uruchom("xdotool", "search --name Kil").Trim()
                 If okno <> "" Then Exit For
                 Threading.Thread.Sleep(500)
             Next
             Assert.NotEqual("", okno)
-            Xdotool("mousemove --window " & okno.Split(ControlChars.Lf)(0) & " 10 10 click 1")
+            Uruchom("xdotool", "mousemove --window " & okno.Split(ControlChars.Lf)(0) & " 10 10 click 1")
             Assert.True(p.WaitForExit(20000))
         End Using
         Assert.Equal({"4   Jezyk", "0     Zadanie", "0   Produkt"}, File.ReadAllLines(Plik("B2Main.cfg")))
@@ -97,9 +97,9 @@ Public Class GlowneTests
     ''' </summary>
     Private Function ZamknijGdyOtwarte(tytul As String) As Threading.Tasks.Task
         Return Threading.Tasks.Task.Run(Sub()
-                                            Dim okno = Xdotool("search --sync --onlyvisible --name " & tytul).Trim().Split(ControlChars.Lf)(0)
+                                            Dim okno = Uruchom("xdotool", "search --sync --onlyvisible --name " & tytul).Trim().Split(ControlChars.Lf)(0)
                                             Threading.Thread.Sleep(1000)
-                                            Xdotool("windowfocus " & okno & " key Escape")
+                                            Uruchom("xdotool", "windowfocus " & okno & " key Escape")
                                         End Sub)
     End Function
 
@@ -131,11 +131,4 @@ Public Class GlowneTests
         Assert.True(Okno.Visible)
     End Sub
 
-    Private Function Xdotool(polecenie As String) As String
-        Using x = Process.Start(New ProcessStartInfo("xdotool", polecenie) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim wynik = x.StandardOutput.ReadToEnd()
-            x.WaitForExit()
-            Return wynik
-        End Using
-    End Function
 End Class
