@@ -36,7 +36,7 @@ Partial Class IXREREN_DL14
         '
         'cmdDalej_0
         '
-        Me.cmdDalej_0.BackColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.cmdDalej_0.BackColor = System.Drawing.SystemColors.ControlText
         Me.cmdDalej_0.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.cmdDalej_0.ForeColor = System.Drawing.SystemColors.ButtonHighlight
         Me.cmdDalej_0.Location = New System.Drawing.Point(225, 142)
@@ -79,6 +79,7 @@ Partial Class IXREREN_DL14
         Me.Label1.TabIndex = 3
         Me.Label1.Text = "Label1"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label1.UseCompatibleTextRendering = True
         '
         'cmdPowrot
         '

@@ -8,6 +8,7 @@ Public Class IXREREN_DL14
     ''' </summary>
     Private Sub IXREREN_Pla_Tytul_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         cmdDalej_0.Text = Msgtxt(47)
+        cmdDalej_0.Visible = True
         Picture1.Visible = False
         Label1.Visible = False
         Picture2_1.Visible = False

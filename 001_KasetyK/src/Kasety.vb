@@ -515,16 +515,16 @@ ByVal Liczba2 As Single, ByVal LkataL As Integer, ByVal Nr_Lk As Integer) As Sin
         ' CSng raises error 13 on text that is not a number, which the handler below turns into
         ' BladStyL = 1 and Kontynuacja = False. The spaces that Kasety_Load's "### ##0" puts
         ' between the thousands are dropped first.
-        LSt(1) = CSng(Replace(Text1_3.Text, " ", ""))
-        LSt(2) = CSng(Replace(Text1_1.Text, " ", ""))
-        LSt(3) = CSng(Replace(Text1_2.Text, " ", ""))
+        LSt(1) = CSng(Text1_3.Text.Replace(" ", ""))
+        LSt(2) = CSng(Text1_1.Text.Replace(" ", ""))
+        LSt(3) = CSng(Text1_2.Text.Replace(" ", ""))
 
         '------- Informacja o spodziewanej wielkości rozpiętuość ------------
 
         If LSt(1) > 8500 Or LSt(2) > 8500 Or LSt(3) > 8500 Then
             ' Spans are capped at 8500, the last grid length; while the form is open a dialog is
-            ' shown and the method returns with Kontynuacja False, while during shutdown the
-            ' capped values are kept without a message.
+            ' shown: Back returns with Kontynuacja False, Continue reads on with the capped spans.
+            ' During shutdown the capped values are kept without a message.
             If LSt(1) > 8500 Then LSt(1) = 8500
             If LSt(2) > 8500 Then LSt(2) = 8500
             If LSt(3) > 8500 Then LSt(3) = 8500
@@ -533,7 +533,7 @@ ByVal Liczba2 As Single, ByVal LkataL As Integer, ByVal Nr_Lk As Integer) As Sin
                 Kontynuacja = False
                 DL14StyL = 5
                 IXREREN_DL14.ShowDialog()
-                Exit Sub
+                If Kontynuacja = False Then Exit Sub
             End If
         End If
 
@@ -1034,6 +1034,10 @@ Bledy_L_przed:
         Dim Lryd(4) As Object
         Dim tryg(4) As Object
         Dim trld(4) As Object
+        ' Tabmom(ww, j, t) holds capacity for side ww (1 np, 2 ps), grid length j and thickness t;
+        ' Tabpr adds a first index for the deflection row chosen by Ugie.
+        Dim Tabmom(2, 13, 6) As Single
+        Dim Tabpr(2, 2, 13, 6) As Single
         Dim k, Nosn, a, p, t, j As Object
         Dim ww As Integer
         Dim pp As Object
@@ -1056,6 +1060,10 @@ Bledy_L_przed:
 
         ' The lookup uses only the first span.
         L = LSt(1)
+        B2WybStaL = Nr_stali - 1
+        ' Profile letter plus steel number: TypWym 1 and Nr_stali 2 give "B2KB1", so the files
+        ' read are B2KB1np.dan and B2KB1ps.dan.
+        Nazwa = "B2K" & Chr(65 + TypWym) & Format(B2WybStaL, "")
         ' Atlas dla blach
         For k = 1 To Ile_L
             If Lk(k) >= LSt(1) Then Nr_lk = k : Exit For
@@ -1064,39 +1072,161 @@ Bledy_L_przed:
         '--------okładne szukanie bieżemy charakterystyczne wartości
         '------- jeżeli moment jest ujemny na l
         Pozytyw = False
-        Czytaj_tab()
         '-------odczyt lewy do obliczenia naporów
         For ww = 1 To 2
-            ' Thicknesses are tried thinnest first; capacity is checked before deflection,
-            ' and the first one with both utilisations at most 1 is kept. Example: Obc_ob
-            ' 1.2 against capacity 1.0 fails, against 1.5 gives 0.8 and goes on to the
-            ' deflection check.
-            For t = 1 To Ile_t
-                ' interpolacja dla moment g=a(l)
-                Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
-                            Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
-                If Pozytyw = False Then
-                    WykorzW(ww) = Obc_ob / Nosn
-                Else
-                    WykorzW(ww) = Ssa_ob / Nosn
-                End If
-                If WykorzW(ww) <= 1.0 Then
-                    ' to samo dla ugięcia
-                    a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
-                               Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+            If Pozytyw = True Then
+                pp = "ps"
+            Else
+                pp = "np"
+            End If
+            FileOpen(1, System.Windows.Forms.Application.StartupPath & "\" & Nazwa & pp & ".dan", OpenMode.Input)
 
-                    If Pozytyw = False Then
-                        WykorzU(ww) = Obc_ch / a
-                    Else
-                        WykorzU(ww) = Ssa_ch / a
-
-                    End If
-                    If WykorzU(ww) <= 1.0 Then
-                        NrrO(ww) = t
-                        Exit For
-                    End If
-                End If
+            For p = 1 To Ile_t
+                Input(1, Jmin(p))
             Next
+            For p = 1 To Ile_t
+                Input(1, Jmax(p))
+            Next p
+            Select Case Schema
+                Case 2
+                    ' Each thickness block is three rows of Ile_L values, so one layout takes 3 ×
+                    ' Ile_t = 18 lines; the skip steps over the one-span and two-span blocks that
+                    ' precede the three-span block.
+                    k = 3 * Ile_t + 3 * Ile_t
+                    Przewin(k)
+                    For t = 1 To Ile_t
+
+                        For j = 1 To Ile_L
+                            Input(1, Tabmom(ww, j, t))
+                        Next
+                        For j = 1 To Ile_L
+                            Input(1, Tabpr(1, ww, j, t))
+                        Next
+                        For j = 1 To Ile_L
+                            Input(1, Tabpr(2, ww, j, t))
+                        Next
+
+                    Next
+                    ' Thicknesses are tried thinnest first; capacity is checked before deflection,
+                    ' and the first one with both utilisations at most 1 is kept. Example: Obc_ob
+                    ' 1.2 against capacity 1.0 fails, against 1.5 gives 0.8 and goes on to the
+                    ' deflection check.
+                    For t = 1 To Ile_t
+                        ' interpolacja dla moment g=a(l)
+                        Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
+                                    Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+                        If Pozytyw = False Then
+                            WykorzW(ww) = Obc_ob / Nosn
+                        Else
+                            WykorzW(ww) = Ssa_ob / Nosn
+                        End If
+                        If WykorzW(ww) <= 1.0 Then
+                            ' to samo dla ugięcia
+                            a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
+                                       Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+
+                            If Pozytyw = False Then
+                                WykorzU(ww) = Obc_ch / a
+                            Else
+                                WykorzU(ww) = Ssa_ch / a
+
+                            End If
+                            If WykorzU(ww) <= 1.0 Then
+                                NrrO(ww) = t
+                                Exit For
+                            End If
+                        End If
+                    Next
+                ' Same search for two spans after skipping the one-span block.
+                Case 1
+                    k = 3 * Ile_t
+                    Przewin(k)
+                    For t = 1 To Ile_t
+                        For j = 1 To Ile_L
+                            Input(1, Tabmom(ww, j, t))
+                        Next
+                        For j = 1 To Ile_L
+                            Input(1, Tabpr(1, ww, j, t))
+                        Next
+
+                        For j = 1 To Ile_L
+                            Input(1, Tabpr(2, ww, j, t))
+                        Next
+                    Next
+
+                    For t = 1 To Ile_t
+                        '----- dla momentu przęsłowego
+                        Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
+                                    Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+
+                        If Pozytyw = False Then
+                            WykorzW(ww) = Obc_ob / Nosn
+                        Else
+                            WykorzW(ww) = Ssa_ob / Nosn
+                        End If
+                        If WykorzW(ww) <= 1.0 Then
+                            '--------- dla momentu podporowego
+                            a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
+                                       Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+
+                            If Pozytyw = False Then
+                                WykorzU(ww) = Obc_ch / a
+                            Else
+                                WykorzU(ww) = Ssa_ch / a
+
+                            End If
+                            If WykorzU(ww) <= 1.0 Then
+                                NrrO(ww) = t
+                                Exit For
+                            End If
+
+                        End If
+                    Next
+
+                ' The one-span block follows the header directly, so nothing is skipped.
+                Case 0
+                    For t = 1 To Ile_t
+                        For j = 1 To Ile_L
+                            Input(1, Tabmom(ww, j, t))
+                        Next j
+                        For j = 1 To Ile_L
+                            Input(1, Tabpr(1, ww, j, t))
+                        Next
+                        For j = 1 To Ile_L
+                            Input(1, Tabpr(2, ww, j, t))
+                        Next
+
+                    Next
+
+                    For t = 1 To Ile_t
+                        '----- dla momentu przęsłowego
+                        Nosn = InterpoL(Tabmom(ww, Nr_lk, t), _
+                                    Tabmom(ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+                        If Pozytyw = False Then
+                            WykorzW(ww) = Obc_ob / Nosn
+                        Else
+                            WykorzW(ww) = Ssa_ob / Nosn
+                        End If
+
+                        If WykorzW(ww) <= 1.0 Then
+                            '--------- dla momentu podporowego
+                            a = InterpoL(Tabpr(Ugie, ww, Nr_lk, t), _
+                                       Tabpr(Ugie, ww, Nr_lk - 1, t), Lk(Nr_lk), Nr_lk)
+                            If Pozytyw = False Then
+                                WykorzU(ww) = Obc_ch / a
+                            Else
+                                WykorzU(ww) = Ssa_ch / a
+
+                            End If
+
+                            If WykorzU(ww) <= 1.0 Then
+                                NrrO(ww) = t : Exit For
+                            End If
+                        End If
+                    Next
+            End Select
+
+            FileClose(1)
             Pozytyw = True
         Next ww
         '------ dla momentu przęsłowego
@@ -1111,8 +1241,27 @@ Bledy_L_przed:
         ' Recomputes all four utilisations at the governing thickness, because each side's search
         ' stopped at its own thickness; Dobrynr records the one-based index.
         If Nr_t >= 0 Then
-            Wykorz_t(Nr_t + 1)
+            '----- dla momentu przęsłowego
+            Nosn = InterpoL(Tabmom(1, Nr_lk, Nr_t + 1), _
+                        Tabmom(1, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
+
+            WykorzW(1) = Obc_ob / Nosn
+
+            Nosn = InterpoL(Tabmom(2, Nr_lk, Nr_t + 1), _
+                        Tabmom(2, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
+            WykorzW(2) = Ssa_ob / Nosn
+
+            '-------- ugięcie ma być < L/l50
+            '--------- dla strony obciażonej
+            a = InterpoL(Tabpr(Ugie, 1, Nr_lk, Nr_t + 1), _
+                       Tabpr(Ugie, 1, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
+            WykorzU(1) = Obc_ch / a
+            '--------- dla strony odwróconej
+            a = InterpoL(Tabpr(Ugie, 2, Nr_lk, Nr_t + 1), _
+                       Tabpr(Ugie, 2, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
+            WykorzU(2) = Ssa_ch / a
             Dobrynr = Nr_t + 1
+
         End If
 
         ' If any check still fails, the thickest sheet (index 6, 1.25) is taken and its
@@ -1122,10 +1271,31 @@ Bledy_L_przed:
             Nr_t = 5  ' przepisanie nr grubości
             Wybr_t = tk(Nr_t + 1)
 
-            Wykorz_t(6)
+            Nosn = InterpoL(Tabmom(1, Nr_lk, 6), _
+                        Tabmom(1, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
+
+            WykorzW(1) = Obc_ob / Nosn
+
+            Nosn = InterpoL(Tabmom(2, Nr_lk, 6), _
+                        Tabmom(2, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
+            WykorzW(2) = Ssa_ob / Nosn
+
+            '-------- ugięcie ma być < L/l50
+            '--------- dla strony obciażonej
+            a = InterpoL(Tabpr(Ugie, 1, Nr_lk, 6), _
+                       Tabpr(Ugie, 1, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
+            WykorzU(1) = Obc_ch / a
+            '--------- dla strony odwróconej
+            a = InterpoL(Tabpr(Ugie, 2, Nr_lk, 6), _
+                       Tabpr(Ugie, 2, Nr_lk - 1, 6), Lk(Nr_lk), Nr_lk)
+            WykorzU(2) = Ssa_ch / a
             Dobrynr = 0
         End If
-        Pokaz_wyniki()
+        tOK(1) = Wybr_t
+        ' The label uses the same TypWym + 1 index as Id2 in Kasety_Load.
+        Ident = "600 x " & Id2(TypWym + 1)
+        NazOK(1) = Ident
+        IXREREN_Kas_Wyniki.ShowDialog()
         Exit Sub
 
     End Sub

@@ -127,13 +127,34 @@ Public Class KasetyTests
         Assert.Empty(okienko)
     End Sub
 
+    ''' <summary>
+    ''' True when the control, drawn without its border, shows both dark and light pixels: its text
+    ''' stands out from its background.
+    ''' </summary>
+    Private Function Czytelny(c As Control) As Boolean
+        Dim ciemne = False, jasne = False
+        Using obraz As New Drawing.Bitmap(c.Width, c.Height)
+            c.DrawToBitmap(obraz, New Drawing.Rectangle(0, 0, c.Width, c.Height))
+            For x = 3 To c.Width - 4
+                For y = 3 To c.Height - 4
+                    Dim jasnosc = obraz.GetPixel(x, y).GetBrightness()
+                    ciemne = ciemne Or jasnosc < 0.3
+                    jasne = jasne Or jasnosc > 0.7
+                Next
+            Next
+        End Using
+        Return ciemne And jasne
+    End Function
+
     <Fact>
-    Public Sub Ostrzezenia_rozpietoscPonad8500_iObliczenioweMniejszeOdCharakterystycznego()
+    Public Sub Ostrzezenia_rozpietoscPonad8500_pustaRozpietosc_iObliczenioweMniejszeOdCharakterystycznego()
         Dim tekst As String = Nothing
+        Dim czytelne As Boolean
         For Each przypadek In {({"9000", "1.20"}, 5, 22), ({"4500", "0.50"}, 6, 2)}
             Wpisz(przypadek.Item1(0), przypadek.Item1(1), "0.80", "1.00", "0.70")
             Dim ostrzezenie = Gdy(Of IXREREN_DL14)(Sub(f)
                                                       tekst = f.Label1.Text
+                                                      czytelne = Czytelny(f.Label1) And (Not f.cmdDalej_0.Visible OrElse Czytelny(f.cmdDalej_0))
                                                       f.cmdPowrot.PerformClick()
                                                   End Sub)
             Dim okienko = Gdy(Of IXREREN_Kas_Wyniki)(Sub(f) f.Close())
@@ -141,9 +162,27 @@ Public Class KasetyTests
             Assert.Single(ostrzezenie)
             Assert.Equal(przypadek.Item2, CInt(DL14StyL))
             Assert.Equal(Msgtxt(przypadek.Item3), tekst)
+            Assert.True(czytelne)
             Assert.Empty(okienko)
             Sprzatnij()
         Next
+
+        ' Continue after the span warning goes on at 8500 mm with the loads on screen: 1.10 mm
+        ' carries 0.32 kN/m² there, 1.00 mm 0.29.
+        Wpisz("9000", "0.30", "0.20", "0.25", "0.15")
+        Dim dalej = Gdy(Of IXREREN_DL14)(Sub(f) f.cmdDalej_0.PerformClick())
+        Dim raport = Wyniki(Okno.cmdSzukaj_t_2)
+        Assert.Single(dalej)
+        Assert.Equal(1.1!, CSng(Wybr_t))
+        Assert.Contains("L = 8.500 m", raport)
+        Assert.Contains("q = 0.30", raport)
+        Sprzatnij()
+
+        ' An empty span is refused before any search.
+        Wpisz("", "1.20", "0.80", "1.00", "0.70")
+        Dim puste = Gdy(Of IXREREN_Kas_Wyniki)(Sub(f) f.Close())
+        Okno.cmdSzukaj_t_2.PerformClick()
+        Assert.Empty(puste)
     End Sub
 
     <Fact>
