@@ -27,6 +27,15 @@ Module IXREREN_Bla_Module
     ''' </summary>
     Public TabW(13, 39) As Single, Tabugie(3, 13, 39) As Single, TabWR(13, 39) As Single
     Public Spraw_B As Boolean, Spraw_Bost As Boolean
+    ''' <summary>
+    ''' The length of span i, as 003's BP_Module holds it for IXREREN_DL64's joint limits: every
+    ''' span of task 0 is L long.
+    ''' </summary>
+    Public ReadOnly Property Lbw(ByVal i As Integer) As Integer
+        Get
+            Return L
+        End Get
+    End Property
 
     ''' <summary>
     ''' Longest sheet that is delivered, and the accepted support widths, in mm.

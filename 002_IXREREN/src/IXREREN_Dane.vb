@@ -1044,7 +1044,7 @@ Public Class IXREREN_Dane
     '_____________________________________________________
     Private Sub btnWroc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWroc.Click
         KoniecG = 1
-        Me.Hide()
+        Me.Close()
     End Sub
     '_____________________________________________________
     Private Sub IXREREN_Dane_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

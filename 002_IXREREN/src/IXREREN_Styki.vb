@@ -315,12 +315,12 @@ Public Class IXREREN_Styki
             Case 1, 3
 
                 ' Codes 1 and 3 allow only support 2; codes 2 and 4 allow supports 2 and 3.
-                ' DL14StyL selects the message that IXREREN_DL14 shows.
+                ' DL14StyL selects the message that IXREREN_DL64 shows.
                 If Nr_podp <> 2 Then
 
                     DL14StyL = 8
 
-                    IXREREN_DL14.ShowDialog()
+                    IXREREN_DL64.ShowDialog()
 
                     Kontynuacja = False
 
@@ -335,7 +335,7 @@ Public Class IXREREN_Styki
 
                     DL14StyL = 8
 
-                    IXREREN_DL14.ShowDialog()
+                    IXREREN_DL64.ShowDialog()
                     Kontynuacja = False
 
                     Exit Sub
@@ -356,7 +356,7 @@ Public Class IXREREN_Styki
             ' The lap length must lie within 8%..12% of L, so for L = 6000 that is 480..720.
             DL14StyL = 9
 
-            IXREREN_DL14.ShowDialog()
+            IXREREN_DL64.ShowDialog()
             Kontynuacja = False
 
             Exit Sub
@@ -376,7 +376,7 @@ Public Class IXREREN_Styki
             DL14StyL = 10
 
 
-            IXREREN_DL14.ShowDialog()
+            IXREREN_DL64.ShowDialog()
             Kontynuacja = False
 
 

@@ -57,35 +57,63 @@ Public Class GlowneTests
         Assert.Equal(0, Produkt)
     End Sub
 
+    ''' <summary>
+    ''' Clicks the first visible window whose name fits wzor (under Mono each control is a window
+    ''' named by its text), waiting up to 30 s for it to show.
+    ''' </summary>
+    Private Sub KliknijOkno(wzor As String)
+        Dim okno As String = ""
+        For proba = 1 To 60
+            okno = Uruchom("xdotool", "search --onlyvisible --name """ & wzor & """").Trim()
+            If okno <> "" Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.NotEqual("", okno)
+        Threading.Thread.Sleep(500)
+        Uruchom("xdotool", "mousemove --window " & okno.Split(ControlChars.Lf)(0) & " 10 10 click 1")
+    End Sub
+
+    ''' <summary>
+    ''' Starts IXREREN.exe as its own process in this folder, with this test's start screen hidden so
+    ''' that the clicks reach the program's windows.
+    ''' </summary>
+    Private Function Start() As Process
+        Okno.Hide()
+        Application.DoEvents()
+        Dim program As New ProcessStartInfo("mono", """" & Plik("IXREREN.exe") & """") With {.UseShellExecute = False, .WorkingDirectory = Application.StartupPath}
+        program.EnvironmentVariables("MONO_IOMAP") = "all"
+        Return Process.Start(program)
+    End Function
+
     <Fact>
-    Public Sub Zadanie0_otwieraDaneIPowrot()
-        Klik(Okno.Label2)
-        Dim dane = Gdy(Of IXREREN_Dane)(Sub(f)
-                                            Assert.False(Okno.Visible)
-                                            f.btnWroc.PerformClick()
-                                        End Sub)
-        Okno.btnDalej.PerformClick()
-        Assert.Single(dane)
-        Assert.Equal("IXREREN: Dane - układy podstawowe", dane(0).Text)
-        Assert.True(Okno.Visible)
-        dane(0).Dispose()
+    Public Sub Zadanie0_powrotDajeDzialajacyEkranStartowy()
+        File.WriteAllLines(Plik("B2Main.cfg"), {"1   Jezyk", "0     Zadanie", "0   Produkt"})
+        Using p = Start()
+            ' Task 0 twice, each time back; then task 1 and back; then the way out.
+            For Each nazwa In {"^Next  >>$", "^<< Back$", "^Next  >>$", "^<< Back$", "^Wall trays$"}
+                KliknijOkno(nazwa)
+            Next
+            Dim wyjscie = ZamknijGdyOtwarte("^Kasety$")
+            KliknijOkno("^Next  >>$")
+            Assert.True(wyjscie.Wait(30000))
+            ' The start screen's buttons stay on screen while it waits for KasetyK, so the way out
+            ' is clicked once KasetyK's window is gone.
+            For proba = 1 To 60
+                If Uruchom("xdotool", "search --onlyvisible --name ^Kasety$").Trim() = "" Then Exit For
+                Threading.Thread.Sleep(500)
+            Next
+            Threading.Thread.Sleep(1500)
+            KliknijOkno("^<<  Exit$")
+            Assert.True(p.WaitForExit(20000))
+        End Using
     End Sub
 
     <Fact>
     Public Sub Wyjscie_zapisujeJezykIKonczyProgram()
         File.WriteAllLines(Plik("B2Main.cfg"), {"4   Jezyk", "0     Zadanie", "0   Produkt"})
         Zad = 0
-        Dim program As New ProcessStartInfo("mono", """" & Plik("IXREREN.exe") & """") With {.UseShellExecute = False, .WorkingDirectory = Application.StartupPath}
-        program.EnvironmentVariables("MONO_IOMAP") = "all"
-        Using p = Process.Start(program)
-            Dim okno As String = ""
-            For proba = 1 To 60
-                okno = Uruchom("xdotool", "search --name Kil").Trim()
-                If okno <> "" Then Exit For
-                Threading.Thread.Sleep(500)
-            Next
-            Assert.NotEqual("", okno)
-            Uruchom("xdotool", "mousemove --window " & okno.Split(ControlChars.Lf)(0) & " 10 10 click 1")
+        Using p = Start()
+            KliknijOkno("Kil")
             Assert.True(p.WaitForExit(20000))
         End Using
         Assert.Equal({"4   Jezyk", "0     Zadanie", "0   Produkt"}, File.ReadAllLines(Plik("B2Main.cfg")))

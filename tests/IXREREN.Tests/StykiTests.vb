@@ -86,23 +86,23 @@ Public Class StykiTests
     End Sub
 
     <Fact>
-    Public Sub Styk_zakresyOdrzucone()
-        Dim style As New List(Of Integer)
-        ' Support 4 does not exist, Z = 100 is below 8 % of L, a = 300 is not 20 below Z = 300.
-        For Each dane In {({"4", "300", "270"}), ({"2", "100", "90"}), ({"2", "300", "300"})}
+    Public Sub Styk_zakresyOdrzuconeZKomunikatem()
+        Dim komunikaty As New List(Of String)
+        ' Support 3 does not exist on two spans, Z = 50 is below 8 % of L, a = 290 is not 20 below Z = 300.
+        For Each dane In {({"3", "300", "270"}), ({"2", "50", "40"}), ({"2", "300", "290"})}
             Assert.False(Styk(Sub(s)
                                   s.txbNrpodp.Text = dane(0)
                                   s.txbZ.Text = dane(1)
                                   s.txbA.Text = dane(2)
-                                  Gdy(Of IXREREN_DL14)(Sub(d)
-                                                           style.Add(DL14StyL)
-                                                           d.cmdPowrot.PerformClick()
+                                  Gdy(Of IXREREN_DL64)(Sub(d)
+                                                           komunikaty.Add(If(d.Label1.Visible, d.Label1.Text, ""))
+                                                           d.btnWroc.PerformClick()
                                                        End Sub)
                               End Sub, Sub(r)
                                        End Sub))
             Sprzatnij()
         Next
-        Assert.Equal({8, 9, 10}, style.ToArray())
+        Assert.Equal({"Wrong supprt number!", "Dimension Z should be in a range 240...360 !", "Dimension a is too large !"}, komunikaty.ToArray())
     End Sub
 
     <Fact>
