@@ -475,7 +475,7 @@ Public Class BELVATEC_Styki
 
                 ' BelkaWzm.j keeps its earlier value when no Pr_prz entry matches. A_ram is
                 ' replaced, so the typed spacing does not enter this count.
-                For j = 1 To NLlok - 1
+                For j = 1 To NLlok
                     If Pr_prz(j) = Nr_podp Then
                         BelkaWzm.j = j
                         Exit For
@@ -486,13 +486,13 @@ Public Class BELVATEC_Styki
                 Quc = MG_SW(BelkaWzm.j, 3)   'b
                 ' Int(0.99 + x) rounds x up unless its fraction is 0.01 or less: 2.3 gives 3, and
                 ' 3.005 gives 3.
-                Ile_wkr = Int((0.99 + Math.Abs(Muc) / ((0.001 * A_ram) + Quc) * Alfa / (Nos_lacz * 2 * Z_l)))
+                Ile_wkr = Int((0.99 + (Math.Abs(Muc) / (0.001 * A_ram) + Quc) * Alfa / (Nos_lacz * 2 * Z_l)))
 
                 If Ile_wkr > 1 Then
                     ' Retried with A_ram = Zakl - 100 only when the first pass needs more than one
                     ' fastener; at least 2 are kept whatever the result.
                     A_ram = Zakl - 100
-                    Ile_wkr = Int((0.99 + Math.Abs(Muc) / ((0.001 * A_ram) + Quc) * Alfa / (Nos_lacz * 2 * Z_l)))
+                    Ile_wkr = Int((0.99 + (Math.Abs(Muc) / (0.001 * A_ram) + Quc) * Alfa / (Nos_lacz * 2 * Z_l)))
 
                 End If
                 If Ile_wkr < 2 Then Ile_wkr = 2

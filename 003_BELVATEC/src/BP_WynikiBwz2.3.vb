@@ -160,26 +160,26 @@ Partial Public Class BP_WynikiBwz2
                 If MG_UG(i, 1) > 0.00001 Then
                     udopx = Lbw(j) / MG_UG(i, 1)
                     udopa_x = Math.Min(udopa_x, udopx)
-                    pkt_x = j
+                    If udopa_x = udopx Then pkt_x = j
                 End If
                 If MG_UG(i, 2) < 0.00001 Then
                     Dim udopz As Single
                     udopz = Math.Abs(Lbw(j) / MG_UG(i, 2))
                     udop_zmax = Math.Min(udop_zmax, udopz)
-                    pkt_zmax = j
+                    If udop_zmax = udopz Then pkt_zmax = j
                 End If
             ElseIf ListaPocZK(i) = 1 Then
                 j = j + 1
                 If MG_UG(i, 1) > 0.00001 Then
                     udopx = Lbw(j) / MG_UG(i, 1)
                     udopa_x = Math.Min(udopa_x, udopx)
-                    pkt_x = j
+                    If udopa_x = udopx Then pkt_x = j
                 End If
                 If MG_UG(i, 2) < 0.00001 Then
                     Dim udopz As Single
                     udopz = Math.Abs(Lbw(j) / MG_UG(i, 2))
                     udop_zmax = Math.Min(udop_zmax, udopz)
-                    pkt_zmax = j
+                    If udop_zmax = udopz Then pkt_zmax = j
                 End If
             End If
         Next i
@@ -187,7 +187,7 @@ Partial Public Class BP_WynikiBwz2
             If MG_UG(NLlok, 1) > 0.00001 Then
                 udopx = Wspo_p / MG_UG(NLlok, 1)
                 udopa_x = Math.Min(udopa_x, udopx)
-                pkt_x = -2
+                If udopa_x = udopx Then pkt_x = -2
             End If
             If MG_UG(NLlok, 2) < 0.00001 Then
                 Dim udopz As Single
@@ -197,8 +197,8 @@ Partial Public Class BP_WynikiBwz2
             End If
         End If
 
-        ' The label must name the element that set udopa_x. This is the last assignment of pkt_x,
-        ' made whenever a ratio is computed, not only when it lowers the minimum.
+        ' The label names the element whose ratio udopa_x kept: pkt_x changes only when a ratio
+        ' is the new minimum.
         Select Case pkt_x
             Case Is = -2
                 ' Here Mid drops only the last three characters, unlike in Wyniki_Ugie.

@@ -372,6 +372,8 @@ Zle:
         BelkaR()
         If Blad Then Exit Sub
         Liczba_przes = Liczba_p
+        ' Kod_przes jak w BP.cfg: 0 jedno przęsło, 1 dwa, 2 trzy i więcej (3 i więcej to zakłady).
+        Kod_przes = Math.Min(Liczba_p - 1, 2)
         L = Lbw(1)
         Me.Visible = False
         BP_Danebc.Show()

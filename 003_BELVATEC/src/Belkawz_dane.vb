@@ -120,6 +120,9 @@ Public Class Belkawz_dane
     End Sub
 
     Private Sub cmdWroc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWroc.Click
+        ' BP_Danebc zamknął się ukryty; pod Mono nie jest wtedy zwolniony, więc zwalnia się go tu i
+        ' Show otwiera nowy, z wartościami sesji.
+        BP_Danebc.Dispose()
         BP_Danebc.Show()
         Me.Close()
     End Sub

@@ -233,6 +233,20 @@ Public Class BelkaTests
         Assert.Equal(gk(1), q1c(1))
     End Sub
 
+    <Fact>
+    Public Sub Obciazenia_Wroc_pokazujeDanePodporIDalejWraca()
+        DoObciazen().cmdWroc.PerformClick()
+        Dim dane = Otwarte(Of BP_Danebc)()
+        Assert.NotNull(dane)
+        Assert.True(dane.cmdDalej_4.Enabled)
+        Assert.Equal("100", dane.Text1_1.Text)
+        Assert.True(dane.rb250.Checked)
+
+        Gdy(Of BP_Wybblachy)(Sub(f) f.cmdDalej.PerformClick())
+        dane.cmdDalej_4.PerformClick()
+        Assert.NotNull(Otwarte(Of Belkawz_dane)())
+    End Sub
+
     ''' <summary>Two loads typed in, then Calculate and the full report.</summary>
     Private Function DoRaportu(przycisk As Func(Of BP_WynPyt, Button)) As BP_WynikiBwz2
         Dim obc = DoObciazen()
@@ -263,9 +277,13 @@ Public Class BelkaTests
 
     <Fact>
     Public Sub Raport_skrocony_iPrzyciski()
+        ' Span 1 (4000 mm) deflects most, relative to its length, so the short report names it.
+        Schemat.txtL_1.Text = "4000"
         Dim raport = DoRaportu(Function(f) f.cmdSkroc)
         Assert.Equal(1, DrukBwz)
-        Assert.Contains(Msgtxt(30), Wydruk("BP.wyd"))
+        Dim skrot = Wydruk("BP.wyd")
+        Assert.Contains(Msgtxt(30), skrot)
+        Assert.Single(skrot.Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(w) w.StartsWith(Msgtxt(58) & "   L/") And w.EndsWith(Msgtxt(60) & "   1")))
 
         ' Titles, then preview.
         Gdy(Of IXREREN_Pla_Tytul)(Sub(f)
@@ -359,6 +377,32 @@ Public Class BelkaTests
         Assert.Contains(Format(Muc, "###0.00") & " kNm/m", tekst)
     End Sub
 
+    <Fact>
+    Public Sub Styki_ostatniaPodporaWewnetrzna_silyTejPodporyILiczbaLacznikow()
+        Schemat.cmbLiczbaP.SelectedIndex = 2
+        Schemat.txtL_1.Text = "4000"
+        Schemat.txtL_2.Text = "5000"
+        Schemat.txtL_3.Text = "3000"
+        Dim obc = DoObciazen()
+        Dodaj(obc, "6.0", "6.0", "0", "12000", "1.5")
+        Gdy(Of BP_WynPyt)(Sub(f) f.cmdSzczeg.PerformClick())
+        obc.cmdOblicz.PerformClick()
+        ' Support 2 first, then support 3, which starts element 3: its moment and shear, not
+        ' support 2's.
+        Dim raport = Otwarte(Of BP_WynikiBwz2)()
+        Styk(raport, False)
+        Dim tekst = Styk(raport, False, Sub(f) f.txbNrpodp.Text = "3")
+
+        Assert.Equal(0, CInt(TypSt))
+        Assert.Equal(MG_SW(3, 5), Muc)
+        Assert.Equal(MG_SW(3, 3), Quc)
+        Assert.NotEqual(MG_SW(2, 5), Muc)
+        ' |M| / (0.001 A) + Q sets the count: about 16 / 0.4 + 19 kN/m takes more than the floor
+        ' of two fasteners.
+        Assert.True(Ile_wkr > 2)
+        Assert.Contains(Format(Muc, "###0.00") & " kNm/m", tekst)
+    End Sub
+
     <Theory>
     <InlineData("1", "300", "270", 8)>
     <InlineData("2", "200", "150", 9)>
@@ -441,6 +485,9 @@ Public Class BelkaTests
         Dim tekst = Wydruk("BP.wyd")
         Assert.Contains(Msgtxt(54) & " (6.27)", tekst)
         Assert.Contains(" = 5.0 / " & nrd & " + ", tekst)
+        ' Three spans: the support line (M < 0) is printed too.
+        Assert.Equal(2, CInt(Kod_przes))
+        Assert.Contains(Msgtxt(20) & " M < 0", tekst)
     End Sub
 
     <Fact>
