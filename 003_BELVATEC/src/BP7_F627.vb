@@ -361,10 +361,10 @@ Partial Public Class BP7_F627
 
         Dim przeslo2 As String
         If Pozytyw Then
-            przeslo2 = Msgtxt(2)
+            przeslo2 = Msgtxt(106)
 
         Else
-            przeslo2 = Msgtxt(3)
+            przeslo2 = Msgtxt(107)
 
         End If
 
@@ -426,7 +426,7 @@ Partial Public Class BP7_F627
             kan.WriteLine(" + |M")
             BP_WynikiBwz2.IndexL("Ed")
             kan.WriteLine("3,," & NaszFor(Akty, "##0.0") & ",1,1.7,3.5,1.,0.,0,0,0,400,5")
-            kan.WriteLine("| M")
+            kan.WriteLine("| / M")
             BP_WynikiBwz2.IndexL("Rd")
             kan.WriteLine("3,," & NaszFor(Akty, "##0.0") & ",1,1.7,3.5,1.,0.,0,0,0,400,5")
             kan.WriteLine(" = " + Format(NEdB, "##0.0") + " / " + Format(N627B, "##0.0") + " + |")

@@ -405,8 +405,9 @@ Skok4:
         If Norma = 2022 Then
             BP7_PodpSkPr.ShowDialog()
         End If
-        ' The form is hidden, not closed. Only the Wroc button sets Kontynuacja to False.
-        Me.Hide()
+        ' The form is closed, as Wroc closes it, so that the forms behind it come back enabled.
+        ' Only the Wroc button sets Kontynuacja to False.
+        Me.Close()
     End Sub
 
     Private Sub cmdWroc_Click_1(sender As Object, e As EventArgs) Handles cmdWroc.Click

@@ -143,9 +143,9 @@ Partial Public Class BP_WynikiBwz2
             End If
             If MG_UG(1, 2) < 0.00001 Then
                 Dim udopz As Single
-                udopz = Wspo_l / MG_UG(1, 2)
-                udop_zmax = Math.Abs(Math.Min(udop_zmax, udopz))
-                pkt_zmax = -1
+                udopz = Math.Abs(Wspo_l / MG_UG(1, 2))
+                udop_zmax = Math.Min(udop_zmax, udopz)
+                If udop_zmax = udopz Then pkt_zmax = -1
             End If
             pocz = 2
         End If
@@ -191,9 +191,9 @@ Partial Public Class BP_WynikiBwz2
             End If
             If MG_UG(NLlok, 2) < 0.00001 Then
                 Dim udopz As Single
-                udopz = Wspo_p / MG_UG(NLlok, 2)
-                udop_zmax = Math.Abs(Math.Min(udop_zmax, udopz))
-                pkt_zmax = -2
+                udopz = Math.Abs(Wspo_p / MG_UG(NLlok, 2))
+                udop_zmax = Math.Min(udop_zmax, udopz)
+                If udop_zmax = udopz Then pkt_zmax = -2
             End If
         End If
 
@@ -212,7 +212,7 @@ Partial Public Class BP_WynikiBwz2
         kan.WriteLine("3,5.," + NaszFor(Akty, "##0.0") + ",1," + "1.5,3.1,1.,0.,0,0,0,400,5")
         kan.WriteLine(Msgtxt(58) + "   L/" + CStr(Int(udopa_x)) + "   " + lit)
         Akty = Akty + 4.3
-        If udop_zmax < 99999 Then
+        If udop_zmax < 10000 Then
             Select Case pkt_zmax
                 Case Is = -2
                     lit = Mid(Msgtxt(69), 1, Len(Msgtxt(69)) - 3)

@@ -823,6 +823,7 @@ Partial Public Class BP_WynikiBwz2
                     If (System.Math.Abs(MG_SW(1, 5)) / PZ2) + (MG_RE(1, 2) / PRW1) > MaxMaxPrS Then
                         MaxMaxPrS = (System.Math.Abs(MG_SW(1, 5)) / PZ2) + (MG_RE(1, 2) / PRW1)
                         je = 1
+                        MGG(je, 1) = MG_RE(1, 2)
                         XXL = PZ2
                     End If
                 End If
@@ -840,6 +841,7 @@ Partial Public Class BP_WynikiBwz2
                         If (System.Math.Abs(MGG(krm, 2)) / PZ2) + (MG_RE(krm, 2) / PRW1) > MaxMaxPrS Then
                             MaxMaxPrS = (System.Math.Abs(MGG(krm, 2)) / PZ2) + (MG_RE(krm, 2) / PRW1)
                             je = krm
+                            MGG(je, 1) = MG_RE(krm, 2)
                             XXL = PZ2
                         End If
                     End If
@@ -856,6 +858,7 @@ Partial Public Class BP_WynikiBwz2
                     If (System.Math.Abs(MG_SW(NLlok, 6)) / PZ2) + (MG_RE(Lpd, 2) / PRW1) > MaxMaxPrS Then
                         MaxMaxPrS = (System.Math.Abs(MG_SW(NLlok, 6)) / PZ2) + (MG_RE(Lpd, 2) / PRW1)
                         je = NLlok
+                        MGG(je, 1) = MG_RE(Lpd, 2)
                         XXL = PZ2
                     End If
                 End If

@@ -247,6 +247,20 @@ Public Class BelkaTests
         Assert.NotNull(Otwarte(Of Belkawz_dane)())
     End Sub
 
+    <Fact>
+    Public Sub DanePodpor_WrocPoWyborzeBlachy_schematZnowuDziala()
+        DoObciazen().cmdWroc.PerformClick()
+        Otwarte(Of BP_Danebc)().cmdWroc.PerformClick()
+
+        ' The scheme's window takes input again: Mono keeps a window it disabled for a modal loop
+        ' disabled when that dialog ends by Hide.
+        Assert.True(Schemat.Visible)
+        Dim xplat = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Assert.True(CBool(xplat.GetMethod("IsEnabled", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, {Schemat.Handle})))
+        Schemat.cmdDalej.PerformClick()
+        Assert.NotNull(Otwarte(Of BP_Danebc)())
+    End Sub
+
     ''' <summary>Two loads typed in, then Calculate and the full report.</summary>
     Private Function DoRaportu(przycisk As Func(Of BP_WynPyt, Button)) As BP_WynikiBwz2
         Dim obc = DoObciazen()
@@ -323,6 +337,48 @@ Public Class BelkaTests
         Assert.Contains(Msgtxt(44) & " 2", tekst)
         Assert.Contains(Msgtxt(47), tekst)
         Assert.Contains(Msgtxt(43), tekst)
+    End Sub
+
+    <Fact>
+    Public Sub Raport_skrocony_warunek3DrukujeReakcjePodporyZeWzoru()
+        ' Lap over support 2: check 3 is governed by support 3, whose reaction is not the largest.
+        Schemat.cmbLiczbaP.SelectedIndex = 2
+        Schemat.txtL_1.Text = "4500"
+        Schemat.txtL_2.Text = "5000"
+        Schemat.txtL_3.Text = "3000"
+        Schemat.chkZ_2.Checked = True
+        Schemat.txtZl_2.Text = "400"
+        Schemat.txtZp_2.Text = "500"
+        Dim obc = DoObciazen()
+        Dodaj(obc, "2.0", "2.0", "0", "12500", "1.5")
+        Gdy(Of BP_WynPyt)(Sub(f) f.cmdSkroc.PerformClick())
+        obc.cmdOblicz.PerformClick()
+
+        Dim linie = Wydruk("BP.wyd").Split({vbCrLf, vbLf}, StringSplitOptions.None)
+        Dim w = Array.FindIndex(linie, Function(l) l.StartsWith(Msgtxt(44) & " 3   (|"))
+        Assert.True(w > 0)
+        Assert.StartsWith(Format(MG_RE(3, 2), "## ##0.00") & " / ", linie(w + 2))
+    End Sub
+
+    <Theory>
+    <InlineData(0, "0", 0)>
+    <InlineData(1, "500", 2)>
+    Public Sub Raport_skrocony_ugiecieWGoreNazywaPodnoszacySiePrzeslo(indeks As Integer, wspornik As String, przeslo As Integer)
+        ' Load on the first 3000 mm only: one span nowhere lifts; of two spans the second lifts,
+        ' while the right overhang bends down.
+        Schemat.cmbLiczbaP.SelectedIndex = indeks
+        Schemat.txtWspP.Text = wspornik
+        Dim obc = DoObciazen()
+        Dodaj(obc, "2.0", "2.0", "0", "3000", "1.5")
+        Gdy(Of BP_WynPyt)(Sub(f) f.cmdSkroc.PerformClick())
+        obc.cmdOblicz.PerformClick()
+
+        Dim wiersze = Wydruk("BP.wyd").Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(w) w.StartsWith(Msgtxt(59) & "   L/")).ToList()
+        If przeslo = 0 Then
+            Assert.Empty(wiersze)
+        Else
+            Assert.EndsWith(Msgtxt(60) & "   " & przeslo, Assert.Single(wiersze))
+        End If
     End Sub
 
     ''' <summary>
@@ -485,9 +541,11 @@ Public Class BelkaTests
         Dim tekst = Wydruk("BP.wyd")
         Assert.Contains(Msgtxt(54) & " (6.27)", tekst)
         Assert.Contains(" = 5.0 / " & nrd & " + ", tekst)
+        Assert.Contains(IdentS & "   t= " & Grub & " mm    " & Msgtxt(106), tekst)
         ' Three spans: the support line (M < 0) is printed too.
         Assert.Equal(2, CInt(Kod_przes))
         Assert.Contains(Msgtxt(20) & " M < 0", tekst)
+        Assert.Contains(vbLf & "| / M", tekst)
     End Sub
 
     <Fact>
