@@ -1353,6 +1353,8 @@ Public Class IXREREN_Dane
 
         Kontynuacja = True
         Czytaj_Ekran()
+        If Kontynuacja = False Then Exit Sub
+
         Zapisz_cfg()
         Sprawdz_dlug()
 
@@ -1381,6 +1383,8 @@ Public Class IXREREN_Dane
 
         Kontynuacja = True
         Czytaj_Ekran()
+        If Kontynuacja = False Then Exit Sub
+
         Zapisz_cfg()
         Sprawdz_dlug()
 

@@ -399,11 +399,12 @@ Public Class IXREREN_F627typ
         Dim N1 As String
 
         Glowka_WL()
+        t627S = "   t = " & Format(Grubot, "#0.00") & " mm"
 
         If Pozytyw Then
-            N1 = Msgtxt(2)
+            N1 = Msgtxt(6)
         Else
-            N1 = Msgtxt(3)
+            N1 = Msgtxt(7)
         End If
         Akty = 25.0!
         If Jezyk = 2 Then kan.WriteLine("8,1")
@@ -467,7 +468,7 @@ Public Class IXREREN_F627typ
             kan.WriteLine(" + |M")
             IndexL_WL("Ed")
             kan.WriteLine("3,," & NaszFor(Akty, "##0.0") & ",1,1.7,3.5,1.,0.,0,0,0,400,5")
-            kan.WriteLine("| M")
+            kan.WriteLine("| / M")
             IndexL_WL("Rd")
             kan.WriteLine("3,," & NaszFor(Akty, "##0.0") & ",1,1.7,3.5,1.,0.,0,0,0,400,5")
             kan.WriteLine(" = " & Format$(NEdB, "##0.0") & " / " & Format$(N627B, "##0.0") & " + |")

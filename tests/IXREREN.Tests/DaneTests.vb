@@ -134,6 +134,29 @@ Public Class DaneTests
     End Sub
 
     <Fact>
+    Public Sub Ostrzezenia_obciazenieZerowe_wszystkieIWybranaNieSzukaja()
+        Dim przed = File.ReadAllLines(Plik("BP2B.cfg"))
+        For Each przycisk In {Okno.btnSzukajw, Okno.btnSzukajwyb}
+            Wpisz(1, "3000", "100", "2.0", "0")
+            Dim style As New List(Of Integer)
+            ' The load warning is answered Back; a second warning would be answered Next.
+            Gdy(Of IXREREN_DL14)(Sub(f)
+                                     style.Add(DL14StyL)
+                                     f.cmdPowrot.PerformClick()
+                                     Gdy(Of IXREREN_DL14)(Sub(d)
+                                                              style.Add(DL14StyL)
+                                                              d.cmdDalej_0.PerformClick()
+                                                          End Sub)
+                                 End Sub)
+            Gdy(Of BP_Wybblachy)(Sub(f) f.cmdDalej.PerformClick())
+            Assert.False(Wyniki(przycisk))
+            Assert.Equal({6}, style.ToArray())
+            Assert.True(Okno.Visible)
+        Next
+        Assert.Equal(przed, File.ReadAllLines(Plik("BP2B.cfg")))
+    End Sub
+
+    <Fact>
     Public Sub Ostrzezenia_wybranaBlachaPozaTablicami()
         Dim style As New List(Of Integer)
         For Each dane In {({"5600", "100"}), ({"1000", "100"}), ({"3000", "40"}), ({"3000", "200"})}

@@ -176,6 +176,9 @@ Public Class StykiTests
         Assert.Contains("Clause (6.27)", tekst)
         Assert.Contains("T50 S250", tekst)
         Assert.Contains(" = 10.0 / " & w.Label1.Text & " + ", tekst)
+        ' The sheet, its thickness and its position as the form shows them; two spans print M < 0.
+        Assert.Contains(Ident & "   " & w.lblGrub.Text & "    " & Msgtxt(6), tekst)
+        Assert.Contains(vbLf & "| / M", tekst)
     End Sub
 
     <Fact>
