@@ -36,8 +36,8 @@ Partial Public Class BP_WynikiBwz2
             End If
             If MG_UG(1, 2) < 0.00001 Then
                 Dim udopz As Single
-                udopz = Wspo_l / MG_UG(1, 2)
-                udop_z = Math.Abs(Math.Min(udop_z, udopz))
+                udopz = Math.Abs(Wspo_l / MG_UG(1, 2))
+                udop_z = Math.Min(udop_z, udopz)
             End If
             ' The first MG_UG row belongs to the left cantilever, so spans start at row 2.
             pocz = 2
@@ -96,8 +96,8 @@ Partial Public Class BP_WynikiBwz2
             End If
             If MG_UG(NLlok, 2) < 0.00001 Then
                 Dim udopz As Single
-                udopz = Wspo_p / MG_UG(NLlok, 2)
-                udop_z = Math.Abs(Math.Min(udop_z, udopz))
+                udopz = Math.Abs(Wspo_p / MG_UG(NLlok, 2))
+                udop_z = Math.Min(udop_z, udopz)
             End If
         End If
         Akty = Akty + 4.3

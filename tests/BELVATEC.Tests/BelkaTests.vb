@@ -381,6 +381,23 @@ Public Class BelkaTests
         End If
     End Sub
 
+    <Fact>
+    Public Sub Raport_pelny_ugiecieWGoreJakWSkroconym()
+        ' Load on span 1 of two spans with a right overhang: span 2 lifts, the overhang bends down.
+        Schemat.cmbLiczbaP.SelectedIndex = 1
+        Schemat.txtWspP.Text = "500"
+        Dim obc = DoObciazen()
+        Dodaj(obc, "2.0", "2.0", "0", "3000", "1.5")
+        Dim wiersz = Function(przycisk As Func(Of BP_WynPyt, Button)) As String
+                         Gdy(Of BP_WynPyt)(Sub(f) przycisk(f).PerformClick())
+                         obc.cmdOblicz.PerformClick()
+                         Otwarte(Of BP_WynikiBwz2)().ToolStripButton4.PerformClick()
+                         Return Assert.Single(Wydruk("BP.wyd").Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(w) w.StartsWith(Msgtxt(59) & "   L/ -")))
+                     End Function
+        Dim skrocony = wiersz(Function(f) f.cmdSkroc)
+        Assert.StartsWith(wiersz(Function(f) f.cmdSzczeg) & "   ", skrocony)
+    End Sub
+
     ''' <summary>
     ''' From the report opens the joints at support 2, as lap (True) or continuity, confirms, and
     ''' takes Next; the joint report BELVATEC_StyWyn is left with Back. Returns B2_St.wyd.
