@@ -8,11 +8,11 @@ Module IXREREN_Kas_Module
     Public kan As System.IO.StreamWriter
     Private rob As String, MsgCS As String, MsgCS1 As String, WyjscieSng As Boolean
     Private Krpr As Integer
-    Private Declare Function GetTempPath Lib "kernel32" Alias "GetTempPathA" (ByVal nBufferLength As Long, ByVal lpBuffer As String) As Long
+    Private Declare Function GetTempPath Lib "kernel32" Alias "GetTempPathA" (ByVal nBufferLength As Integer, ByVal lpBuffer As String) As Integer
     Public Declare Function GetVersion Lib "kernel32" () As Long
-    Private Declare Function WaitForSingleObject Lib "kernel32" (ByVal hHandle As Long, ByVal dwMilliseconds As Long) As Long
-    Private Declare Function OpenProcess Lib "kernel32" (ByVal dwAccess As Long, ByVal fInherit As Integer, ByVal hObject As Long) As Long
-    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Long) As Long
+    Private Declare Function WaitForSingleObject Lib "kernel32" (ByVal hHandle As IntPtr, ByVal dwMilliseconds As Integer) As Integer
+    Private Declare Function OpenProcess Lib "kernel32" (ByVal dwAccess As Integer, ByVal fInherit As Integer, ByVal hObject As Integer) As IntPtr
+    Private Declare Function CloseHandle Lib "kernel32" (ByVal hObject As IntPtr) As Integer
     Private idProg As Long
     Private iExit As Long
     ''' <summary>
@@ -35,8 +35,8 @@ Module IXREREN_Kas_Module
                                    Optional milliseconds As Long = -1) As Boolean
 
         Const SYNCHRONIZE = &H100000
-        Dim hProc As Long
-        hProc = OpenProcess(SYNCHRONIZE, True, taskId)
+        Dim hProc As IntPtr
+        hProc = OpenProcess(SYNCHRONIZE, True, CInt(taskId))
         WaitForProcess = (WaitForSingleObject(hProc, milliseconds) <> -1)
         CloseHandle(hProc)
 
@@ -47,6 +47,7 @@ Module IXREREN_Kas_Module
         Static err As Integer
 
         ' GetTempPath returns how many characters it wrote, and Left$ keeps just that many.
+        buffer = Space(261)
         length = GetTempPath(Len(buffer), buffer)
         TemporaryDirectory = Left$(buffer, length)
     End Function
@@ -101,6 +102,7 @@ Module IXREREN_Kas_Module
         FileClose(1)
 
         FileOpen(1, Application.StartupPath + "\BP2Kas.cfg", OpenMode.Input)
+        Try
         ' Skips the language line written by Zapisz_cfg, because the language was already read
         ' from B2Main.cfg.
         rob = LineInput(1)
@@ -127,9 +129,9 @@ Module IXREREN_Kas_Module
         Input(1, robstr)
         Input(1, Nr_t)
         Input(1, robstr)
-        Input(1, pom)
+        pom = LineInput(1).Trim()
         Nagl4 = pom
-        Input(1, pom)
+        pom = LineInput(1).Trim()
         Nagl6 = pom
         ' Fire_yes and Fire_lim share one line, as Zapisz_cfg writes them.
         Input(1, Fire_yes)
@@ -141,7 +143,9 @@ Module IXREREN_Kas_Module
             Input(1, LSt(i))
             Input(1, robstr)
         Next
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
     ''' <summary>
     ''' A Jezyk above 2 falls back to 1. A negative value matches no case and leaves Msgtxt
