@@ -46,11 +46,13 @@ Public Class IXREREN_Kas_Wyniki
         VScrollBar1.Left = PictureBox1.Width + 15
         Clipboard.Clear()
         ' Shell with Wait True blocks until the helper exits or 10000 ms pass, and the EMF is read
-        ' straight after it returns.
+        ' after it returns only if the helper finished in time and the file exists.
         zzz = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        If zzz = 0 AndAlso File.Exists(Application.StartupPath & "\$a1.emf") Then
+            fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
+            PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            fs.Close()
+        End If
     End Sub
     Private Sub Zapis_dla_98BBX()
         Dim i
