@@ -31,6 +31,7 @@ Public Class BP_Wybblachy
             blaNaz = blaNaz + 1
             OdczBla(blaNaz) = wej.ReadLine
         Loop
+        wej.Close()
 
         Kontynuacja = True
         Select Case Jezyk
