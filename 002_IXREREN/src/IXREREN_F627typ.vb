@@ -186,6 +186,7 @@ Public Class IXREREN_F627typ
         End Select
         TextBox1.Text = Format$(M627, "###0.00")
         TextBox3.Text = Format$(M627B, "###0.00")
+        przeslo627S = If(lblPrzes.Visible, Przeslo, "")
         Call Oblicz()
 
     End Sub
