@@ -111,7 +111,7 @@ Public Class IXREREN_Styki
 
         MyImage = New System.IO.FileStream _
         (Application.StartupPath & Nazwa_obrazka, IO.FileMode.Open, IO.FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(MyImage)
+        PictureBox1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(New System.IO.BinaryReader(MyImage).ReadBytes(CInt(MyImage.Length))))
         MyImage.Close()
 
         ' ImageList slot 0 is the continuity picture and slot 1 the lap picture, matching TypSt.
