@@ -914,7 +914,7 @@ Err_ekr:
 
         ' The pass with the lower result was checked at its own thinner sheet, so both
         ' utilisations are worked out again at the chosen thickness.
-        If Nr_t > 0 Then
+        If Nr_t >= 0 Then
             W = InterpoL(TabW(1, Nr_lk, Nr_t + 1), TabW(1, Nr_lk - 1, Nr_t + 1), Lk(Nr_lk), Nr_lk)
             WykorzW(1) = Obc_ob / W
 
