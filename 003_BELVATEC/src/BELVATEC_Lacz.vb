@@ -5,10 +5,13 @@ Public Class BELVATEC_Lacz
 
         ' The file must exist in the program folder, or FileOpen throws during Load.
         FileOpen(1, Application.StartupPath & "\IXREREN_Lacz.cfg", OpenMode.Input)
-        ' Input reads the name up to the first comma or line end, then the capacity as a number.
-        Input(1, NazwaWkr)
-        Input(1, Nos_lacz)
-        FileClose(1)
+        ' The name is the whole first line, commas included; the capacity is read as a number.
+        Try
+            NazwaWkr = LineInput(1)
+            Input(1, Nos_lacz)
+        Finally
+            FileClose(1)
+        End Try
 
 
         ' Jezyk values 0 to 6 are handled; any other leaves the designer texts Label1 to Label3
@@ -67,8 +70,9 @@ Public Class BELVATEC_Lacz
         FileOpen(1, Application.StartupPath & "\IXREREN_Lacz.cfg", OpenMode.Output)
         ' One value per line, the order Load reads them back in.
         Print(1, NazwaWkr & vbCrLf)
-        ' Only the saved copy is rounded: 3.456 stays in Nos_lacz but is written as 3.46.
-        Print(1, Format(Nos_lacz, "##0.00") & vbCrLf)
+        ' Only the saved copy is rounded: 3.456 stays in Nos_lacz but is written as 3.46, with a
+        ' decimal point in any locale.
+        Print(1, Replace(Format(Nos_lacz, "##0.00"), ",", ".") & vbCrLf)
         FileClose(1)
 
 
