@@ -75,8 +75,11 @@ Public Class BELVATEC_StyWyn
         ' helper is still running.
         J = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        Try
+            PictureBox1.Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Both files get the same header. B2_St1.wyd is closed here, but ka1 stays open on B2_St.wyd,
@@ -222,8 +225,13 @@ Public Class BELVATEC_StyWyn
         Clipboard.Clear()
         J = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        Dim stary As Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
     End Sub
     ''' <summary>
     ''' Same as tbrDrukuj_Click apart from the first value in W_KK.txt.
@@ -238,8 +246,13 @@ Public Class BELVATEC_StyWyn
         Clipboard.Clear()
         J = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        Dim stary As Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
     End Sub
     Private Sub tbrExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrExit.Click
         Kontynuacja = False
