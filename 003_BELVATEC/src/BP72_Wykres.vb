@@ -36,6 +36,7 @@ Public Class BP72_Wykres
         If FileIO.FileSystem.FileExists(Application.StartupPath & "\" & "Wykres.png") Then Kill(Application.StartupPath & "\" & "Wykres.png")
 
         InicjujObszar()
+        Wykres.Dispose()
         Wykres = Graphics.FromImage(WykresVirt)
         Wykres.Clear(Color.White)
         Wykres.DrawLine(Pisak1, 20, 160, 930, 160)          ' 930=960-30 !!!
@@ -113,15 +114,16 @@ Public Class BP72_Wykres
         U1X = Math.Abs(MG_UG(1, 1))
         U1Y = Math.Abs(MG_UG(1, 2))
         M1 = Math.Abs(MG_MP(1))
-        Q1 = Math.Abs(MG_MP(1))
+        Q1 = Math.Abs(MG_SW(1, 0))
+        If Math.Abs(MG_SW(1, 6)) > Q1 Then Q1 = Math.Abs(MG_SW(1, 6))
 
         For I = 2 To Nl
             If Math.Abs(MG_UG(I, 1)) > U1X Then U1X = Math.Abs(MG_UG(I, 1))
             If Math.Abs(MG_UG(I, 2)) > U1Y Then U1Y = Math.Abs(MG_UG(I, 2))
             If Math.Abs(MG_MP(I)) > M1 Then M1 = Math.Abs(MG_MP(I))
 
-            If Math.Abs(MG_SW(I, 0)) < Q1 Then Q1 = Math.Abs(MG_SW(I, 0))
-            If Math.Abs(MG_SW(I, 6)) < Q1 Then Q1 = Math.Abs(MG_SW(I, 6))  '29.10.2015 Dodatkowo
+            If Math.Abs(MG_SW(I, 0)) > Q1 Then Q1 = Math.Abs(MG_SW(I, 0))
+            If Math.Abs(MG_SW(I, 6)) > Q1 Then Q1 = Math.Abs(MG_SW(I, 6))  '29.10.2015 Dodatkowo
         Next
 
         If U1X >= Math.Abs(U1Y) Then                        ' Skalowanie przemieszczeń
@@ -152,5 +154,15 @@ Public Class BP72_Wykres
     Private Sub BP72_Wykres_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Wykres = e.Graphics
         Wykres.DrawImage(WykresVirt, 10, 65, WykresVirt.Width, WykresVirt.Height)
+    End Sub
+
+    Private Sub BP72_Wykres_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Pisak1.Dispose()
+        Pisak2.Dispose()
+        Pisak3.Dispose()
+        Pisak4.Dispose()
+        Cyfry.Dispose()
+        WykresVirt.Dispose()
+        WezlyVirt.Dispose()
     End Sub
 End Class
