@@ -78,15 +78,15 @@ Public Class BP7_Pytanie3
                 Msgtext2 = "Zlé číslo nosníka"
         End Select
 
-        ' A blank entry is rejected here so it never reaches the numeric assignment below.
-        If txbNumer.Text = "" Then
+        ' A blank or non-numeric entry is rejected here so it never reaches the numeric assignment below.
+        If txbNumer.Text = "" Or Not IsNumeric(txbNumer.Text) Then
             MessageBox.Show(Msgtext1, Msgattention, MessageBoxButtons.OK, MessageBoxIcon.Error)
             BP_Module.Kontynuacja = False
         Else
             BP_Module.Nr_prze_edy1 = txbNumer.Text
             ' Valid span numbers run from 1 to Lpd - 1; for example, with Lpd = 4 only 1, 2 and 3
             ' pass. On a bad number the dialog stays open with Kontynuacja False.
-            If BP_Module.Nr_prze_edy1 = 0 Or BP_Module.Nr_prze_edy1 > BelkaWzm.Lpd - 1 Then
+            If BP_Module.Nr_prze_edy1 < 1 Or BP_Module.Nr_prze_edy1 > BelkaWzm.Lpd - 1 Then
                 MessageBox.Show(Msgtext2, Msgattention, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 BP_Module.Kontynuacja = False
             Else : BP_Module.Kontynuacja = True : Me.Close()
