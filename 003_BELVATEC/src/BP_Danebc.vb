@@ -219,7 +219,7 @@ Err_:
         ' Screen values are read only after the sheet dialog. A parse failure stops the
         ' computation.
         Call Czytaj_ekr()
-        If Wyjscie_Czytaj_ekr = False Then Exit Sub
+        If Wyjscie_Czytaj_ekr = False Then Me.Visible = True : Exit Sub
 
         If Produkt = 0 Then
             ' The file name is the prefix plus 9 + Nr_wybr_blachy in two digits; for example, 3
@@ -357,7 +357,11 @@ Err_:
 
         ' The opposite-sign file is read without the Jmin/Jmax pass, so this skips its two leading
         ' lines plus four lines per earlier thickness. For example, Wybr_tnr = 3 skips 10 lines.
-        Ile_rek = 2 + 4 * (Wybr_tnr - 1)
+        If Perfo = 0 Then
+            Ile_rek = 2 + 4 * (Wybr_tnr - 1)
+        Else
+            Ile_rek = 2 + 4 * (Wybr_tnrP - 1)
+        End If
         Przewin(Ile_rek)
         '------------- cY Sd
         For j = 1 To Ile_l
@@ -379,7 +383,7 @@ Err_:
         Next i
         ' When the loop runs through without Exit For, i ends as Ile_l + 1. This test then sets
         ' the last-span moment.
-        If i >= Ile_l Then
+        If i > Ile_l Then
             MR2 = TabW(1, Ile_l) * (Lk(Ile_l) / 1000.0) ^ 2 / 8.0
         End If
 
@@ -447,7 +451,7 @@ Err_:
                     Exit For
                 End If
             Next i
-            If i >= Ile_l Then
+            If i > Ile_l Then
                 MR2GB = TabW(1, Ile_l) * (Lk(Ile_l) / 1000.0) ^ 2 / 8.0
             End If
 
@@ -518,10 +522,10 @@ Err_:
             Sigmin = 0.97 * TabW(1, 1) * Lk(1)
             For i = 2 To Ile_l
                 If TabW(1, i) < Sigmin / Lk(i) Then
-                    MR2DW = MR2 + (TabW(1, i) * (Lk(i) ^ 2) / 8000000)
+                    MR2DW = MR2 + (1.025 * TabW(1, i) * (Lk(i) ^ 2) / 8000000)
                     Exit For
                 Else
-                    If i = Ile_l Then MR2DW = MR2 + 1.025 * TabW(1, Ile_l) * (Lk(Ile_l) / 1000.0) ^ 2 / 8.0
+                    If i = Ile_l Then MR2DW = MR2 + TabW(1, Ile_l) * (Lk(Ile_l) / 1000.0) ^ 2 / 8.0
                 End If
             Next i
         End If
@@ -553,10 +557,10 @@ Err_:
             Sigmin = 0.97 * TabW(1, 1) * Lk(1)
             For i = 2 To Ile_l
                 If TabW(1, i) < Sigmin / Lk(i) Then
-                    MR1D2 = MR1 + TabW(1, i) * (Lk(i) ^ 2) / 8000000
+                    MR1D2 = MR1 + 1.025 * TabW(1, i) * (Lk(i) ^ 2) / 8000000
                     Exit For
                 Else
-                    If i = Ile_l Then MR1D2 = MR1 + 1.025 * TabW(1, Ile_l) * (Lk(Ile_l) / 1000.0) ^ 2 / 8.0
+                    If i = Ile_l Then MR1D2 = MR1 + TabW(1, Ile_l) * (Lk(Ile_l) / 1000.0) ^ 2 / 8.0
                 End If
             Next i
 
