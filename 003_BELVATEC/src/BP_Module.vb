@@ -196,9 +196,9 @@ Module BP_Module
                 Pozytyw = False
             End If
 
-            Input(1, pom)
+            pom = LineInput(1).Trim()
             Nagl4 = pom
-            Input(1, pom)
+            pom = LineInput(1).Trim()
             Nagl6 = pom
 
             Input(1, Fire_yes)
@@ -274,9 +274,9 @@ Module BP_Module
                 Pozytyw = False
             End If
 
-            Input(1, pom)
+            pom = LineInput(1).Trim()
             Nagl4 = pom
-            Input(1, pom)
+            pom = LineInput(1).Trim()
             Nagl6 = pom
 
             Input(1, Fire_yes)
