@@ -16,7 +16,7 @@ Module BP_StatK
     Private IB(50), AR(50), X(40), Y(40), L_prz(20), L_poc(20), L_kon(20), J_prz(20) As Single
     Private Kody_w(40) As Integer
     Private QX(201), Mx(201), NX(201), BMOM(201) As Double
-    Private SLOPE(121), DEFL(121, 30) As Double
+    Private SLOPE(121), DEFL(121, 50) As Double
     Private A(120, 60), Q(120) As Double
     Private n(50, 2), m(50, 2), MAXM(50), QU(50, 2), RL(50), RP(50), RM(50), RV(50), RH(50), X0(50), MD(50) As Double
     Private ST(6, 6), TR(6, 6), LV(6), UG(6), UL(6) As Double
@@ -178,6 +178,7 @@ Module BP_StatK
         For i = 1 To 20
             RV(i) = 0.0
             RM(i) = 0.0
+            RH(i) = 0.0
         Next i
 
         MMX = 0
