@@ -34,6 +34,7 @@ Public Class BP_Wybblachy
             i = i + 1
             Nm(i) = sr.ReadLine
         Loop
+        sr.Close()
 
         Select Case Jezyk
 
@@ -119,7 +120,7 @@ Public Class BP_Wybblachy
                 Case 2
                     ls_bl = 3
                     For i = 4 To 6
-                        Do_wyboru(i) = CStr(i - 3)
+                        Do_wyboru(i - 3) = CStr(i)
                         icbBlachy.Items.Add(Nm(i))
                     Next
                 Case 4
@@ -210,7 +211,7 @@ Skok2:
             Next
             If Wybr_tnr2 = 0 Then
                 ' Index 1 is the next thickness above the main one.
-                cmbGrubosci2.SelectedIndex() = 1
+                cmbGrubosci2.SelectedIndex() = Math.Min(1, cmbGrubosci2.Items.Count - 1)
             Else
                 cmbGrubosci2.SelectedIndex() = Wybr_tnr2 - Wybr_tnr
             End If
@@ -295,7 +296,7 @@ Skok4:
         If DWjest Then
             Wybr_tnr3 = cmbGrubosci3.SelectedIndex + 1
             If cmbGrubosci3.SelectedIndex < 0 Then
-                Grub3 = cmbGrubosci2.Items(0)
+                Grub3 = Format(tlok(1), "0.00")
             Else
                 Grub3 = cmbGrubosci3.Items(cmbGrubosci3.SelectedIndex)
             End If
