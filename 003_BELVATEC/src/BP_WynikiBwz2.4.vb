@@ -137,14 +137,15 @@ Partial Public Class BP_WynikiBwz2
 
         If Uzu(Lpd) <> -3 And Wspo_p < 1 Then
             If Npd(2, Lpd) < 0 Then
-                GPret = 2
+                Pret = 2
             Else
-                GPret = 1
+                Pret = 1
             End If
             If MG_RE(Lpd, 2) > 0 Then
                 If Norma = 2010 Then PZ3 = PRs1 Else PZ3 = R_wRd2022
-                If MaxMaxPrS < (MG_RE(Lpd, 2) / (GPret * PZ3)) Then
-                    MaxMaxPrS = (MG_RE(Lpd, 2) / (GPret * PZ3))
+                If MaxMaxPrS < (MG_RE(Lpd, 2) / (Pret * PZ3)) Then
+                    MaxMaxPrS = (MG_RE(Lpd, 2) / (Pret * PZ3))
+                    GPret = Pret
                     je = Lpd
                     Ekx = MG_RE(Lpd, 2)
                 End If
@@ -428,8 +429,8 @@ Partial Public Class BP_WynikiBwz2
                         LPret = krm
                     End If
 
-                    If MG_SW(krm, 6) / (2 * MR1) < MiN1 Then
-                        MiN1 = MG_SW(krm, 6) / (2 * MR1)
+                    If MG_SW(krm, 6) / (2 * MR2) < MiN1 Then
+                        MiN1 = MG_SW(krm, 6) / (2 * MR2)
                         MinskrLe = i
                         MinskrWe = 2
                         PPret = krm
@@ -451,7 +452,7 @@ Partial Public Class BP_WynikiBwz2
                     krm = krm + 2
                 End If
             Next krm
-            If System.Math.Abs(MiN1) / MR2 > System.Math.Abs(Max1 / MR1) Then
+            If System.Math.Abs(MiN1) > System.Math.Abs(Max1) Then
                 Select Case MinskrWe
                     Case 1
                         NapisZi = "    " + Msgtxt(47)
@@ -601,19 +602,19 @@ Partial Public Class BP_WynikiBwz2
                                 MaksskrLe = 1
                                 XXP = PZ2
                             End If
-                            If System.Math.Abs(MG_SW(krm + 2, 3)) / VRRd > 0.5 Then
-                                If MG_SW(krm + 2, 5) < 0 Then
-                                    PZ2 = MR2
-                                Else
-                                    PZ2 = MR1
-                                End If
-                                If System.Math.Abs(MG_SW(krm + 2, 5)) / PZ2 + (2 * System.Math.Abs(MG_SW(krm + 2, 3)) / VRRd - 1) ^ 2 > MaxMaxPrS Then
-                                    MaxMaxPrS = System.Math.Abs(MG_SW(krm + 2, 5)) / PZ2 + (2 * System.Math.Abs(MG_SW(krm + 2, 3)) / VRRd - 1) ^ 2
-                                    je = i
-                                    MinskrLe = krm + 2
-                                    MaksskrLe = 3
-                                    XXP = PZ2
-                                End If
+                        End If
+                        If System.Math.Abs(MG_SW(krm + 2, 3)) / VRRd > 0.5 Then
+                            If MG_SW(krm + 2, 5) < 0 Then
+                                PZ2 = MR2
+                            Else
+                                PZ2 = MR1
+                            End If
+                            If System.Math.Abs(MG_SW(krm + 2, 5)) / PZ2 + (2 * System.Math.Abs(MG_SW(krm + 2, 3)) / VRRd - 1) ^ 2 > MaxMaxPrS Then
+                                MaxMaxPrS = System.Math.Abs(MG_SW(krm + 2, 5)) / PZ2 + (2 * System.Math.Abs(MG_SW(krm + 2, 3)) / VRRd - 1) ^ 2
+                                je = i
+                                MinskrLe = krm + 2
+                                MaksskrLe = 3
+                                XXP = PZ2
                             End If
                         End If
                         krm = krm + 2
