@@ -619,21 +619,21 @@ Partial Public Class BP_WynikiBwz2
                     kan.WriteLine("    " + Msgtxt(48))
                     Akty = Akty + 4.5
                     If GBtak(NzaK(Kpoz)) = 0 And DWtak(NzaK(Kpoz)) = 0 Then
-                        If MG_SW(Kp, 5) < 0.0 Then
+                        If MG_SW(Kp + 2, 5) < 0.0 Then
                             e = MR2
                         Else
                             e = MR1
                         End If
                     Else
                         If GBtak(NzaK(Kpoz)) > 0 Then
-                            If MG_SW(Kp, 5) < 0.0 Then
+                            If MG_SW(Kp + 2, 5) < 0.0 Then
                                 e = MR2GB
                             Else
                                 e = MR1GB
                             End If
                         End If
                         If DWtak(NzaK(Kpoz)) > 0 Then
-                            If MG_SW(Kp, 5) < 0.0 Then
+                            If MG_SW(Kp + 2, 5) < 0.0 Then
                                 e = MR2DW
                             Else
                                 e = MR1DW
@@ -818,9 +818,6 @@ Partial Public Class BP_WynikiBwz2
                     If D2tak(1) > 0 Then
                         kan.WriteLine(Msgtxt(44) + " 1    " + Format(MG_RE(1, 2), "####0.00") + " / " + Format(PRW1D2, "####0.00") + " = ")
                         rob3 = MG_RE(1, 2) / PRW1D2
-                    Else
-                        kan.WriteLine(Msgtxt(44) + " 1    " + Format(MG_RE(1, 2), "####0.00") + " / " + Format(PRW1, "####0.00") + " = ")
-                        rob3 = MG_RE(1, 2) / PRW1
                     End If
                 End If
                 Zapiszrob3()
@@ -955,6 +952,13 @@ Partial Public Class BP_WynikiBwz2
                         BelkaWzm.k = 2
                     End If
                     rob3 = Math.Abs(MG_SW(BelkaWzm.k, 5)) / e : Mpodp627(1) = MG_SW(BelkaWzm.k, 5)
+                    ' Printed for a clamped end, whose point 1 is the support. With an overhang point 1 is
+                    ' its free end, and the D2 row is printed at point 2 in the loop below.
+                    If Wspo_l = 0 Then
+                        kan.WriteLine("3,15.," + NaszFor(Akty, "##0.0") + ",1,1.5,3.1,1.,0.,0,0,0,400,5")
+                        kan.WriteLine(Msgtxt(44) + " 1   |" + Format(MG_SW(BelkaWzm.k, 5), "## ##0.00") + "| / " + Format(e, "## ##0.00") + " = ")
+                        Zapiszrob3() : Akty = Akty + 4.5
+                    End If
                 End If
             End If
             ' Kpoz is raised once at Kp = 2, so it becomes 1 there with a left overhang and 2
@@ -1027,7 +1031,8 @@ Partial Public Class BP_WynikiBwz2
                             End If
                         End If
                     End If
-                    If Koniecnieb(Numer_podp(Kp, Kp0) - 1) > 0 Then
+                    If GBtak(Kpoz) > 0 Or DWtak(Kpoz) > 0 Then
+                    ElseIf Koniecnieb(Numer_podp(Kp, Kp0) - 1) > 0 Then
                         If MG_SW(Kp, 5) < 0.0 Then
                             e = MR2D2
                         Else
