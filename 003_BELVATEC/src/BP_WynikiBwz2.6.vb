@@ -116,11 +116,13 @@ Partial Public Class BP_WynikiBwz2
         ' finished.
         i = Shell(Chr(34) & P1S & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & P1S & "\W_KK.txt" & Chr(34), vbHide, True, 10000)
 
-        ' Throws if the helper did not write $a2.emf within the wait, because any older copy was
-        ' deleted first.
-        fs = New FileStream(P1S & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        Picture2.Image = FromStream(fs)
-        fs.Close()
+        ' Loaded only if the helper ended within the wait and wrote $a2.emf, because any older
+        ' copy was deleted first.
+        If i = 0 AndAlso File.Exists(P1S & "\$a2.emf") Then
+            fs = New FileStream(P1S & "\$a2.emf", FileMode.Open, FileAccess.Read)
+            Picture2.Image = FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+            fs.Close()
+        End If
         Me.Show()
     End Sub
 
