@@ -403,13 +403,17 @@ Partial Public Class BP_WynikiBwz2
         'Drukujemy
         Dim s As Integer
 
-        ' Waits up to 10 000 ms for the utility to exit. The next step then opens $a2.emf.
+        ' Waits up to 10 000 ms for the utility to exit; $a2.emf is opened only if it did.
         s = Shell(Chr(34) & P1S & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & P1S & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
+        If s <> 0 Then Exit Sub
 
         'Wczytujemy obraz z pliku
         fi = New System.IO.FileStream(P1S & "\$a2.emf", IO.FileMode.Open, IO.FileAccess.Read)
-        Picture2.Image = Image.FromStream(fi)
-        fi.Close()
+        Try
+            Picture2.Image = Image.FromStream(New MemoryStream(New BinaryReader(fi).ReadBytes(CInt(fi.Length))))
+        Finally
+            fi.Close()
+        End Try
 
     End Sub
 
