@@ -35,10 +35,10 @@ Module BelkaWzm
     Private node, i_mx As Int32
     Private mm, mn, A3, t As Int32
     Public druk As Boolean
-    Private MS(11), MD(10), RR(11), MD_CH(10), VD(11), VG(10), MD1(11), MD2(10), MG1(10), MG2(10) As Double
+    Private MS(11), MD(60), RR(11), MD_CH(10), VD(11), VG(10), MD1(11), MD2(10), MG1(10), MG2(10) As Double
     Public V_KK(20) As Double
     Public P_Mg(9), Mp_MG(21), Ms_MG(15), Mpdz_MG(24), Mpdp_MG(11), V_Mg(24), F_MG(22) As Single
-    Private DEFL_MA(2, 50) As Double
+    Private DEFL_MA(2, 60) As Double
     Public DEFL_Mg(2, 50), Npd(2, 10) As Single
     Public i_ana As Int32   ' =0-wizualizacja wynikow wytezen i przemieszczen
     Public Lms(15), LMpdz(15), LMpdp(15), LNpdp(15), LVMG(2, 25), LFMG(16) As Int32
@@ -54,7 +54,7 @@ Module BelkaWzm
     Private MAXM(60), X0(60), N0(60) As Double '*****wynikowe sily w elementach
     Private RH(20), RV(20), RM(20) As Double '*****wyniki - reakcje!!!!
     Private QX(201), Mx(201), NX(201) As Double
-    Private BMOM(201), SLOPE(101), DEFL(101, 10) As Double
+    Private BMOM(201), SLOPE(101), DEFL(101, 60) As Double
     Private A(240, 60), Q(240) As Double '****globalna macierz sztywnosci
 
     Sub BelkaR()
@@ -269,6 +269,7 @@ Module BelkaWzm
         'macierz obciazen Q(3*Nk+1)
         '-----------------------------------------------------
         If Blad = True Then
+            If i_ana = 0 And druk = False Then FileClose(92)
             GoTo LN_Koniec
         End If
         '**********Uwtorzenie pliku z macierza sztywnosci globalnej
@@ -629,9 +630,9 @@ LN8845:
         Next
 
         For i = 1 To Nsl
-            ' Code = j*100 + element number. The element number is the last two digits, and it
-            ' must be below 50 for the rounded division to give it.
-            j = Lsl(i) / 100
+            ' Code = j*100 + element number. The element number is the last two digits, split off
+            ' by integer division.
+            j = Lsl(i) \ 100
             k = Lsl(i) - j * 100
             F_MG(i) = -n(k, 1)
         Next
@@ -889,9 +890,9 @@ LN5990:
             End If
 LN8305:
         Next
-        ' The uniform PY is added as a full-span load. PX does not enter here.
-        RA = PY(IE) * L * 0.5
-        XPP = XPP + PY(IE) * DX
-        XMO = XMO + RA * DX - DX * DX * PY(IE) * 0.5
+        ' The uniform load is added as a full-span load, using its transverse component QQ.
+        RA = QQ * L * 0.5
+        XPP = XPP + QQ * DX
+        XMO = XMO + RA * DX - DX * DX * QQ * 0.5
     End Sub
 End Module
