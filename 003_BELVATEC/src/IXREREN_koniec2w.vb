@@ -35,13 +35,14 @@ Public Class IXREREN_koniec2w
         ' here.
         btnWroc.Text = "<< " & Msgtxt(75)
         btnDalej.Text = Msgtxt(74) & " >>"
-        ' Only Wroc sets this back to False, so closing the window any other way leaves it True.
-        Kontynuacja = True
+        ' Only Dalej sets this to True, so closing the window any other way leaves it False.
+        Kontynuacja = False
     End Sub
 
     Private Sub btnDalej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDalej.Click
         ' Codes stored are 0 over this support, 1 lap over this support, 2 on the next support.
         Koniecnieb(Lpd) = kon2w
+        Kontynuacja = True
 
         Me.Close()
     End Sub
