@@ -10,7 +10,8 @@ Public Class IXREREN_Dane
     Private Sub Czytaj_cfg()
 
         ' Fields are read in the order Zapisz_cfg writes them. Each value is followed by a label
-        ' word, which is read into znak and dropped. The Nagl4 and Nagl6 lines have no label.
+        ' word, which is read into znak and dropped. The Nagl4 and Nagl6 lines have no label and
+        ' are read whole, commas included.
         Dim znak As String = ""
         Dim PozytywCfg As Integer
 
@@ -37,8 +38,8 @@ Public Class IXREREN_Dane
             Else
                 Pozytyw = False
             End If
-            Input(1, Nagl4)
-            Input(1, Nagl6)
+            Nagl4 = LineInput(1)
+            Nagl6 = LineInput(1)
             Input(1, Dodaj_cwl)
             Input(1, znak)
             Input(1, g_g)
@@ -89,8 +90,8 @@ Public Class IXREREN_Dane
             Else
                 Pozytyw = False
             End If
-            Input(1, Nagl4)
-            Input(1, Nagl6)
+            Nagl4 = LineInput(1)
+            Nagl6 = LineInput(1)
             Input(1, Dodaj_cwl)
             Input(1, znak)
             Input(1, g_g)
