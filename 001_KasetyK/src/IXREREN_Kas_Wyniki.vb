@@ -50,8 +50,11 @@ Public Class IXREREN_Kas_Wyniki
         zzz = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
         If zzz = 0 AndAlso File.Exists(Application.StartupPath & "\$a1.emf") Then
             fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
-            PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-            fs.Close()
+            Try
+                PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+            Finally
+                fs.Close()
+            End Try
         End If
     End Sub
     Private Sub Zapis_dla_98BBX()
@@ -287,9 +290,15 @@ Public Class IXREREN_Kas_Wyniki
         FileClose(1)
         Zapis_dla_98BBX()
         zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If zzz <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Dim stary As System.Drawing.Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
         '==================================
     End Sub
 
@@ -312,9 +321,15 @@ Public Class IXREREN_Kas_Wyniki
         FileClose(1)
         Zapis_dla_98BBX()
         zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If zzz <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Dim stary As System.Drawing.Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
     End Sub
 
     ''' <summary>
@@ -333,9 +348,15 @@ Public Class IXREREN_Kas_Wyniki
         Zapis_dla_98BBX()
         Clipboard.Clear()
         zzz = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If zzz <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Dim stary As System.Drawing.Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
     End Sub
 
     ''' <summary>
@@ -350,9 +371,15 @@ Public Class IXREREN_Kas_Wyniki
         FileClose(1)
         Zapis_dla_98BBX()
         zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If zzz <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Dim stary As System.Drawing.Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
     End Sub
 
     Private Sub VScrollBar1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar1.Scroll

@@ -56,9 +56,15 @@ Public Class IXREREN_Wyniki
         Zapis_Wyniki()
 
         zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If zzz <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Dim stary As System.Drawing.Image = PictureBox1.Image
+        Try
+            PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+        Finally
+            fs.Close()
+        End Try
+        If stary IsNot Nothing Then stary.Dispose()
 
         ' The page keeps its proportions; the bar scrolls what lies below the window.
         PictureBox1.Height = PictureBox1.Width * PictureBox1.Image.Height / PictureBox1.Image.Width

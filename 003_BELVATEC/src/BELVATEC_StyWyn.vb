@@ -71,9 +71,9 @@ Public Class BELVATEC_StyWyn
         Next
         Zapis_dla98BP2Sty()
         Clipboard.Clear()
-        ' Waits at most 10000 ms for the hidden helper; after that the picture is read even if the
-        ' helper is still running.
+        ' Waits at most 10000 ms for the hidden helper; the picture is read only if it has ended.
         J = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
+        If J <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
         Try
             PictureBox1.Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
@@ -224,6 +224,7 @@ Public Class BELVATEC_StyWyn
         Zapis_dla98BP2Sty()
         Clipboard.Clear()
         J = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
+        If J <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
         Dim stary As Image = PictureBox1.Image
         Try
@@ -245,6 +246,7 @@ Public Class BELVATEC_StyWyn
         Zapis_dla98BP2Sty()
         Clipboard.Clear()
         J = Shell(Chr(34) & Application.StartupPath & "\W98_prt.exe" & Chr(34) & " " & Chr(34) & Application.StartupPath & "\W_KK.txt" & Chr(34), AppWinStyle.Hide, True, 10000)
+        If J <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
         Dim stary As Image = PictureBox1.Image
         Try

@@ -57,7 +57,7 @@ Public Class BELVATEC_Styki
 
         PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         fs = New FileStream(Application.StartupPath & "\ka1.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
+        PictureBox1.Image = Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
         fs.Close()
 
         rbtUciagl.Enabled = False

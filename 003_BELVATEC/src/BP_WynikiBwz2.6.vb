@@ -120,8 +120,13 @@ Partial Public Class BP_WynikiBwz2
         ' copy was deleted first.
         If i = 0 AndAlso File.Exists(P1S & "\$a2.emf") Then
             fs = New FileStream(P1S & "\$a2.emf", FileMode.Open, FileAccess.Read)
-            Picture2.Image = FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
-            fs.Close()
+            Dim stary As Image = Picture2.Image
+            Try
+                Picture2.Image = FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
+            Finally
+                fs.Close()
+            End Try
+            If stary IsNot Nothing Then stary.Dispose()
         End If
         Me.Show()
     End Sub
