@@ -398,6 +398,42 @@ Public Class BelkaTests
         Assert.StartsWith(wiersz(Function(f) f.cmdSzczeg) & "   ", skrocony)
     End Sub
 
+    ''' <summary>Lines of the full report for a load of 2.0 x 1.5 over the whole beam.</summary>
+    Private Function RaportPelny(dlugosc As String) As String()
+        Dim obc = DoObciazen()
+        Dodaj(obc, "2.0", "2.0", "0", dlugosc, "1.5")
+        Gdy(Of BP_WynPyt)(Sub(f) f.cmdSzczeg.PerformClick())
+        obc.cmdOblicz.PerformClick()
+        Return Wydruk("BP.wyd").Split({vbCrLf, vbLf}, StringSplitOptions.None)
+    End Function
+
+    <Fact>
+    Public Sub Raport_pelny_grubszaBlachaNadWspornikiem_warunek1JedenWierszZJejNosnoscia()
+        Schemat.txtWspL.Text = "500"
+        Schemat.chkGB_1.Checked = True
+        Dim wiersze = RaportPelny("6500").Where(Function(w) w.StartsWith(Msgtxt(44) & " 1    ")).ToList()
+
+        Assert.EndsWith(" / " & Format(PRW1GB, "####0.00") & " = ", Assert.Single(wiersze))
+    End Sub
+
+    <Fact>
+    Public Sub Raport_pelny_grubszaBlachaPrzyUtwierdzeniu_warunek2DrukujePodporeUtwierdzona()
+        Schemat.cmbKonL.SelectedIndex = 1
+        Schemat.chkGB_1.Checked = True
+        Dim wiersze = RaportPelny("6000").Where(Function(w) w.StartsWith(Msgtxt(44) & " 1   |")).ToList()
+
+        Assert.Equal(Msgtxt(44) & " 1   |" & Format(MG_SW(1, 5), "## ##0.00") & "| / " & Format(If(MG_SW(1, 5) < 0, MR2GB, MR1GB), "## ##0.00") & " = ", Assert.Single(wiersze))
+    End Sub
+
+    <Fact>
+    Public Sub Schemat_drugaWarstwa_oknoKoncaZamknieteKrzyzykiem_odznaczaPrzeslo()
+        Dim koniec = Gdy(Of IXREREN_koniec2w)(Sub(f) f.Close())
+        Schemat.chkD2_1.Checked = True
+
+        Assert.Single(koniec)
+        Assert.False(Schemat.chkD2_1.Checked)
+    End Sub
+
     ''' <summary>
     ''' From the report opens the joints at support 2, as lap (True) or continuity, confirms, and
     ''' takes Next; the joint report BELVATEC_StyWyn is left with Back. Returns B2_St.wyd.

@@ -86,6 +86,25 @@ Public Class StykiTests
     End Sub
 
     <Fact>
+    Public Sub Styk_lacznikUzytkownika_nazwaZPrzecinkiemWracaCala()
+        Dim zapisany As String() = Nothing
+        Dim wpisz = Sub(nazwa As String) Styk(Sub(s)
+                                                   s.cmbLaczniki.SelectedIndex = s.cmbLaczniki.Items.Count - 1
+                                                   Gdy(Of BELVATEC_Lacz)(Sub(l)
+                                                                             zapisany = {l.txbNazwa.Text, l.txbNosnosc.Text}
+                                                                             l.txbNazwa.Text = nazwa
+                                                                             l.txbNosnosc.Text = "3.2"
+                                                                             l.cmdDalej.PerformClick()
+                                                                         End Sub)
+                                               End Sub, Sub(r)
+                                                        End Sub)
+        wpisz("Wkret, 6.3")
+        wpisz("Wkret, 6.3")
+
+        Assert.Equal({"Wkret, 6.3", "3.20"}, zapisany)
+    End Sub
+
+    <Fact>
     Public Sub Styk_zakresyOdrzuconeZKomunikatem()
         Dim komunikaty As New List(Of String)
         ' Support 3 does not exist on two spans, Z = 50 is below 8 % of L, a = 290 is not 20 below Z = 300.

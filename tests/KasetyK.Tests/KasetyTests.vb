@@ -196,6 +196,7 @@ Public Class KasetyTests
                 Next
                 Gdy(Of IXREREN_Pla_Tytul)(Sub(t)
                                               t.Text1_0.Text = "Nowy tytul"
+                                              t.Text1_1.Text = "Sciana, os A"
                                               t.cmdDalej_0.PerformClick()
                                           End Sub)
                 f.tbrKoment.PerformClick()
@@ -214,5 +215,14 @@ Public Class KasetyTests
         Assert.Single(koniec)
         Assert.False(Okno.Visible)
         Assert.Equal(0, CInt(File.ReadAllText(Path.Combine(Application.StartupPath, "Koniec.txt"))))
+
+        ' The next start reads the saved titles back whole, commas included.
+        Dim nastepne = KasetyK.My.MyProject.Forms.Kasety
+        nastepne.Show()
+        Try
+            Assert.Equal("Sciana, os A", nastepne.Text4.Text)
+        Finally
+            nastepne.Dispose()
+        End Try
     End Sub
 End Class
