@@ -19,7 +19,7 @@ Public Class IXREREN_Kas_Wyniki
     ''' </summary>
     Dim fs As FileStream
     Private Sub BX_Wyniki_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim zzz As Integer
+        Dim IdProcesu As Integer
         Time = Now
         Me.Text = "Blachprofil 2"
         ' The first value is -2 here and in tbrKoment_Click, -1 for print, 1 for print with device
@@ -47,8 +47,8 @@ Public Class IXREREN_Kas_Wyniki
         Clipboard.Clear()
         ' Shell with Wait True blocks until the helper exits or 10000 ms pass, and the EMF is read
         ' after it returns only if the helper finished in time and the file exists.
-        zzz = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        If zzz = 0 AndAlso File.Exists(Application.StartupPath & "\$a1.emf") Then
+        IdProcesu = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If IdProcesu = 0 AndAlso File.Exists(Application.StartupPath & "\$a1.emf") Then
             fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
             Try
                 PictureBox1.Image = System.Drawing.Image.FromStream(New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length))))
@@ -282,15 +282,15 @@ Public Class IXREREN_Kas_Wyniki
     ''' Same sequence as on load, except the action value is -1 and the clipboard is not cleared.
     ''' </summary>
     Private Sub tbrDrukuj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrDrukuj.Click
-        Dim zzz As Integer
+        Dim IdProcesu As Integer
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         Print(1, "-1, 1.0, 0.5, 0.9", vbCrLf)
         Print(1, (Application.StartupPath & "\Pla1.wyd"), vbCrLf)
         Print(1, (Application.StartupPath & "\Pla.wyd"), vbCrLf)
         FileClose(1)
         Zapis_dla_98BBX()
-        zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        If zzz <> 0 Then Exit Sub
+        IdProcesu = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If IdProcesu <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
         Dim stary As System.Drawing.Image = PictureBox1.Image
         Try
@@ -313,15 +313,15 @@ Public Class IXREREN_Kas_Wyniki
     ''' Same sequence as printing, with action value 2.
     ''' </summary>
     Private Sub tbrZapiszEMF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrZapiszEMF.Click
-        Dim zzz As Integer
+        Dim IdProcesu As Integer
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         Print(1, "2, 1.0, 0.5, 0.9", vbCrLf)
         Print(1, (Application.StartupPath & "\Pla1.wyd"), vbCrLf)
         Print(1, (Application.StartupPath & "\Pla.wyd"), vbCrLf)
         FileClose(1)
         Zapis_dla_98BBX()
-        zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        If zzz <> 0 Then Exit Sub
+        IdProcesu = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If IdProcesu <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
         Dim stary As System.Drawing.Image = PictureBox1.Image
         Try
@@ -337,7 +337,7 @@ Public Class IXREREN_Kas_Wyniki
     ''' the user closes it.
     ''' </summary>
     Private Sub tbrKoment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrKoment.Click
-        Dim zzz As Integer
+        Dim IdProcesu As Integer
         IXREREN_Pla_Tytul.ShowDialog()
         Zapisz_cfg()
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
@@ -347,8 +347,8 @@ Public Class IXREREN_Kas_Wyniki
         FileClose(1)
         Zapis_dla_98BBX()
         Clipboard.Clear()
-        zzz = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        If zzz <> 0 Then Exit Sub
+        IdProcesu = Shell("""" & Application.StartupPath & "\W98_PRT.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If IdProcesu <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
         Dim stary As System.Drawing.Image = PictureBox1.Image
         Try
@@ -363,15 +363,15 @@ Public Class IXREREN_Kas_Wyniki
     ''' Same sequence as printing, with action value 1.
     ''' </summary>
     Private Sub tbrDrukujw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbrDrukujw.Click
-        Dim zzz As Integer
+        Dim IdProcesu As Integer
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         Print(1, "1, 1.0, 0.5, 0.9", vbCrLf)
         Print(1, (Application.StartupPath & "\Pla1.wyd"), vbCrLf)
         Print(1, (Application.StartupPath & "\Pla.wyd"), vbCrLf)
         FileClose(1)
         Zapis_dla_98BBX()
-        zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        If zzz <> 0 Then Exit Sub
+        IdProcesu = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If IdProcesu <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a1.emf", FileMode.Open, FileAccess.Read)
         Dim stary As System.Drawing.Image = PictureBox1.Image
         Try

@@ -46,7 +46,7 @@ Public Class IXREREN_Wyniki
     ''' runs W98_prt.exe and shows the picture it leaves.
     ''' </summary>
     Private Sub Pokaz(ByVal Tryb As String)
-        Dim zzz As Integer
+        Dim IdProcesu As Integer
 
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         Print(1, Tryb, vbCrLf)
@@ -55,8 +55,8 @@ Public Class IXREREN_Wyniki
         FileClose(1)
         Zapis_Wyniki()
 
-        zzz = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        If zzz <> 0 Then Exit Sub
+        IdProcesu = Shell("""" & Application.StartupPath & "\W98_prt.exe"" """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
+        If IdProcesu <> 0 Then Exit Sub
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
         Dim stary As System.Drawing.Image = PictureBox1.Image
         Try
