@@ -129,10 +129,8 @@ Module IXREREN_Kas_Module
         Input(1, robstr)
         Input(1, Nr_t)
         Input(1, robstr)
-        pom = LineInput(1).Trim()
-        Nagl4 = pom
-        pom = LineInput(1).Trim()
-        Nagl6 = pom
+        Nagl4 = LineInput(1).Trim()
+        Nagl6 = LineInput(1).Trim()
         ' Fire_yes and Fire_lim share one line, as Zapisz_cfg writes them.
         Input(1, Fire_yes)
         Input(1, Fire_lim)

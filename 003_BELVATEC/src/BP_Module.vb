@@ -196,10 +196,8 @@ Module BP_Module
                 Pozytyw = False
             End If
 
-            pom = LineInput(1).Trim()
-            Nagl4 = pom
-            pom = LineInput(1).Trim()
-            Nagl6 = pom
+            Nagl4 = LineInput(1).Trim()
+            Nagl6 = LineInput(1).Trim()
 
             Input(1, Fire_yes)
             Input(1, Fire_lim)
@@ -274,10 +272,8 @@ Module BP_Module
                 Pozytyw = False
             End If
 
-            pom = LineInput(1).Trim()
-            Nagl4 = pom
-            pom = LineInput(1).Trim()
-            Nagl6 = pom
+            Nagl4 = LineInput(1).Trim()
+            Nagl6 = LineInput(1).Trim()
 
             Input(1, Fire_yes)
             Input(1, Fire_lim)
