@@ -277,8 +277,8 @@ Public Class Glowne
                 FileOpen(1, Application.StartupPath & "\Kasety\B2Main.cfg", OpenMode.Output)
 
                 ' Print adds no line ending, so CRLF is appended explicitly. "#0" gives at least
-                ' one digit; for example, 3 gives "3" and 0 gives "0".
-                Print(1, Format(Jezyk, "#0") & "   Jezyk" & (Chr(13)) & (Chr(10)))
+                ' one digit; for example, 1 gives "1" and 0 gives "0".
+                Print(1, Format(J, "#0") & "   Jezyk" & (Chr(13)) & (Chr(10)))
                 Print(1, "1" & "     Zadanie" & (Chr(13)) & (Chr(10)))
 
                 FileClose(1)

@@ -132,10 +132,10 @@ Public Class GlowneTests
     End Function
 
     <Fact>
-    Public Sub Zadanie1_uruchamiaKasetyKWWybranymJezykuIWraca()
+    Public Sub Zadanie1_uruchamiaKasetyKPoAngielskuDlaJezykaSpozaJegoTrzechIWraca()
         Dim folder = Path.Combine(Application.StartupPath, "Kasety")
         File.Delete(Path.Combine(folder, "Koniec.txt"))
-        Klik(Okno.PictureBox2)
+        Klik(Okno.PictureBox4)
         Klik(Okno.Label4)
         Dim wyjscie = ZamknijGdyOtwarte("^Kasety$")
         Okno.btnDalej.PerformClick()
