@@ -42,6 +42,11 @@ Module Okna
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The user comes back to a window: Activated, which Mono under Xvfb never raises.</summary>
+    Sub Aktywuj(f As Form)
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Runs a program (xdotool) to its end and returns what it printed.</summary>
     Function Uruchom(program As String, argumenty As String) As String
         Using p = Process.Start(New ProcessStartInfo(program, argumenty) With {.UseShellExecute = False, .RedirectStandardOutput = True})

@@ -118,10 +118,10 @@ Public Class IXREREN_Pytanie3
     End Sub
 
     ''' <summary>
-    ''' Activated also fires whenever the form regains focus, for example after an error box closes,
-    ''' so every rejected entry is reset to 1.
+    ''' Shown fires each time the dialog opens, so every opening starts from span 1. A number typed
+    ''' since then stays when the form regains focus.
     ''' </summary>
-    Private Sub BP7_Pytanie3_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub IXREREN_Pytanie3_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         txbNumer.Focus()
         txbNumer.Text = "1"
     End Sub

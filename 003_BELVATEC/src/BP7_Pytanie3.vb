@@ -99,10 +99,10 @@ Public Class BP7_Pytanie3
     End Sub
 
     ''' <summary>
-    ''' Activated fires again after an error message box closes, so the entry goes back to "1" after
-    ''' every rejected attempt.
+    ''' Shown fires each time the dialog opens, so every opening starts from "1". A number typed
+    ''' since then stays when the form regains focus.
     ''' </summary>
-    Private Sub BP7_Pytanie3_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub BP7_Pytanie3_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         txbNumer.Focus()
         txbNumer.Text = "1"
     End Sub

@@ -574,6 +574,7 @@ Public Class BelkaTests
         Dim okno As BP7_F627 = Nothing
         Gdy(Of BP7_Pytanie3)(Sub(q)
                                  q.txbNumer.Text = "2"
+                                 Aktywuj(q)
                                  Gdy(Of BP7_F627)(Sub(f)
                                                       okno = f
                                                       f.txbN.Text = "5.0"

@@ -160,12 +160,13 @@ Public Class StykiTests
         Next
     End Sub
 
-    ''' <summary>Opens the 6.27 check from the results for span 1, prints it and closes it.</summary>
+    ''' <summary>Opens the 6.27 check from the results for span 2, typed before the user comes back to the window, prints it and closes it.</summary>
     Private Function Warunek627() As IXREREN_F627typ
         Dim okno627 As IXREREN_F627typ = Nothing
         Gdy(Of IXREREN_Wyniki)(Sub(f)
                                    Gdy(Of IXREREN_Pytanie3)(Sub(p)
-                                                                p.txbNumer.Text = "1"
+                                                                p.txbNumer.Text = "2"
+                                                                Aktywuj(p)
                                                                 p.btnDalej.PerformClick()
                                                             End Sub)
                                    Gdy(Of IXREREN_F627typ)(Sub(w)
@@ -186,6 +187,7 @@ Public Class StykiTests
     Public Sub Warunek627_obliczenieIWydruk()
         Dim w = Warunek627()
         Assert.NotNull(w)
+        Assert.Equal("Span 2", w.lblPrzes.Text)
         ' N_Rd of T50 S250 0.63 from Baza\Param\BP2Par11.dan.
         Dim ncr = File.ReadAllLines(Path.Combine(Application.StartupPath, "Baza", "Param", "BP2Par11.dan"))(0).Split(" "c)(0)
         Assert.Equal(11, NrParam)
