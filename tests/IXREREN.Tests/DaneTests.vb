@@ -181,7 +181,7 @@ Public Class DaneTests
         Okno.chkFire_yes.Checked = True
         Okno.txbFire_lim.Text = "70"
         Okno.chkS250.Checked = False
-        Okno.TextBox1.Text = "Magazyn"
+        Okno.TextBox1.Text = "Magazyn, hala 2"
         Wyniki(Okno.btnSzukajw)
         Okno.Dispose()
 
@@ -196,7 +196,7 @@ Public Class DaneTests
         Assert.True(nowe.chkFire_yes.Checked)
         Assert.False(nowe.chkS250.Checked)
         Assert.True(nowe.chkS280.Checked)
-        Assert.Equal("Magazyn", nowe.TextBox1.Text)
+        Assert.Equal("Magazyn, hala 2", nowe.TextBox1.Text)
         nowe.Dispose()
     End Sub
 
